@@ -1,0 +1,536 @@
+Option Explicit On 
+Imports System.Data.OleDb
+Imports System.Timers
+Imports System.IO
+Imports System.Runtime.InteropServices.Marshal
+Imports Microsoft.VisualBasic
+Imports Microsoft.Win32
+Imports System.Drawing.Color
+Imports System.Collections.Generic
+Imports System.Windows.Forms
+Imports System.Linq
+Imports Microsoft.Office.Interop
+Imports System.Web
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Writes one value per line: eight general settings, then five lines for each of groups 1 to
+    ''' 12, which makes 68 lines in all. RestoreFromFile reads by position, so any line added,
+    ''' removed or reordered here must be mirrored there. Write errors are swallowed and can leave a
+    ''' partly written file.
+    ''' </summary>
+    Sub SaveToFile()
+        Try
+
+            ' Without an append flag the writer replaces the previous settings file.
+            Dim sw As StreamWriter = New StreamWriter(AppPath & "\Settings.txt")
+            sw.WriteLine(txtfirm.Text)
+            sw.WriteLine(txtexcelpath.Text)
+            sw.WriteLine(txtsheet.Text)
+            sw.WriteLine(txttimer.Text)
+            ' Booleans are written as "True" or "False" so that CBool in RestoreFromFile can read
+            ' them back.
+            sw.WriteLine(chktime.Checked)
+            sw.WriteLine(txttime.Text)
+
+            sw.WriteLine(rdcrlf.Checked)
+            sw.WriteLine(rdlf.Checked)
+            sw.WriteLine(cmbgroup1.Text)
+            sw.WriteLine(txtstartcell1.Text)
+            sw.WriteLine(txtstopcell1.Text)
+            sw.WriteLine(txtstarttime1.Text)
+            sw.WriteLine(txtstoptime1.Text)
+            sw.WriteLine(cmbgroup2.Text)
+            sw.WriteLine(txtstartcell2.Text)
+            sw.WriteLine(txtstopcell2.Text)
+            sw.WriteLine(txtstarttime2.Text)
+            sw.WriteLine(txtstoptime2.Text)
+            sw.WriteLine(cmbgroup3.Text)
+            sw.WriteLine(txtstartcell3.Text)
+            sw.WriteLine(txtstopcell3.Text)
+            sw.WriteLine(txtstarttime3.Text)
+            sw.WriteLine(txtstoptime3.Text)
+            sw.WriteLine(cmbgroup4.Text)
+            sw.WriteLine(txtstartcell4.Text)
+            sw.WriteLine(txtstopcell4.Text)
+            sw.WriteLine(txtstarttime4.Text)
+            sw.WriteLine(txtstoptime4.Text)
+            sw.WriteLine(cmbgroup5.Text)
+            sw.WriteLine(txtstartcell5.Text)
+            sw.WriteLine(txtstopcell5.Text)
+            sw.WriteLine(txtstarttime5.Text)
+            sw.WriteLine(txtstoptime5.Text)
+            sw.WriteLine(cmbgroup6.Text)
+            sw.WriteLine(txtstartcell6.Text)
+            sw.WriteLine(txtstopcell6.Text)
+            sw.WriteLine(txtstarttime6.Text)
+            sw.WriteLine(txtstoptime6.Text)
+            sw.WriteLine(cmbgroup7.Text)
+            sw.WriteLine(txtstartcell7.Text)
+            sw.WriteLine(txtstopcell7.Text)
+            sw.WriteLine(txtstarttime7.Text)
+            sw.WriteLine(txtstoptime7.Text)
+            sw.WriteLine(cmbgroup8.Text)
+            sw.WriteLine(txtstartcell8.Text)
+            sw.WriteLine(txtstopcell8.Text)
+            sw.WriteLine(txtstarttime8.Text)
+            sw.WriteLine(txtstoptime8.Text)
+            sw.WriteLine(cmbgroup9.Text)
+            sw.WriteLine(txtstartcell9.Text)
+            sw.WriteLine(txtstopcell9.Text)
+            sw.WriteLine(txtstarttime9.Text)
+            sw.WriteLine(txtstoptime9.Text)
+            sw.WriteLine(cmbgroup10.Text)
+            sw.WriteLine(txtstartcell10.Text)
+            sw.WriteLine(txtstopcell10.Text)
+            sw.WriteLine(txtstarttime10.Text)
+            sw.WriteLine(txtstoptime10.Text)
+            sw.WriteLine(cmbgroup11.Text)
+            sw.WriteLine(txtstartcell11.Text)
+            sw.WriteLine(txtstopcell11.Text)
+            sw.WriteLine(txtstarttime11.Text)
+            sw.WriteLine(txtstoptime11.Text)
+            sw.WriteLine(cmbgroup12.Text)
+            sw.WriteLine(txtstartcell12.Text)
+            sw.WriteLine(txtstopcell12.Text)
+            sw.WriteLine(txtstarttime12.Text)
+            sw.WriteLine(txtstoptime12.Text)
+            sw.Close()
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+
+    ''' <summary>
+    ''' Reads Settings.txt in exactly the order SaveToFile writes it. If the file is missing, every
+    ''' field is reset and CRLF is selected. Errors are swallowed, and fields read before the
+    ''' failure keep their new values.
+    ''' </summary>
+    Sub RestoreFromFile()
+        Try
+
+            Dim filecheck As FileInfo
+            Dim sr As StreamReader
+            filecheck = New System.IO.FileInfo(AppPath & "\Settings.txt")
+            If filecheck.Exists Then
+                sr = New StreamReader(AppPath & "\Settings.txt")
+
+                txtfirm.Text = sr.ReadLine
+                txtexcelpath.Text = sr.ReadLine
+                txtsheet.Text = sr.ReadLine
+                txttimer.Text = sr.ReadLine
+                ' CBool needs Boolean or numeric text. Anything else throws and ends the restore
+                ' at this point.
+                chktime.Checked = CBool(sr.ReadLine())
+                txttime.Text = sr.ReadLine
+
+                rdcrlf.Checked = CBool(sr.ReadLine())
+                rdlf.Checked = CBool(sr.ReadLine())
+                cmbgroup1.Text = sr.ReadLine
+                txtstartcell1.Text = sr.ReadLine()
+                txtstopcell1.Text = sr.ReadLine()
+                txtstarttime1.Text = sr.ReadLine
+                txtstoptime1.Text = sr.ReadLine
+
+                cmbgroup2.Text = sr.ReadLine
+                txtstartcell2.Text = sr.ReadLine()
+                txtstopcell2.Text = sr.ReadLine()
+                txtstarttime2.Text = sr.ReadLine
+                txtstoptime2.Text = sr.ReadLine
+
+                cmbgroup3.Text = sr.ReadLine
+                txtstartcell3.Text = sr.ReadLine()
+                txtstopcell3.Text = sr.ReadLine()
+                txtstarttime3.Text = sr.ReadLine
+                txtstoptime3.Text = sr.ReadLine
+
+                cmbgroup4.Text = sr.ReadLine
+                txtstartcell4.Text = sr.ReadLine()
+                txtstopcell4.Text = sr.ReadLine()
+                txtstarttime4.Text = sr.ReadLine
+                txtstoptime4.Text = sr.ReadLine
+
+                cmbgroup5.Text = sr.ReadLine
+                txtstartcell5.Text = sr.ReadLine()
+                txtstopcell5.Text = sr.ReadLine()
+                txtstarttime5.Text = sr.ReadLine
+                txtstoptime5.Text = sr.ReadLine
+
+                cmbgroup6.Text = sr.ReadLine
+                txtstartcell6.Text = sr.ReadLine()
+                txtstopcell6.Text = sr.ReadLine()
+                txtstarttime6.Text = sr.ReadLine
+                txtstoptime6.Text = sr.ReadLine
+
+                cmbgroup7.Text = sr.ReadLine
+                txtstartcell7.Text = sr.ReadLine()
+                txtstopcell7.Text = sr.ReadLine()
+                txtstarttime7.Text = sr.ReadLine
+                txtstoptime7.Text = sr.ReadLine
+
+                cmbgroup8.Text = sr.ReadLine
+                txtstartcell8.Text = sr.ReadLine()
+                txtstopcell8.Text = sr.ReadLine()
+                txtstarttime8.Text = sr.ReadLine
+                txtstoptime8.Text = sr.ReadLine
+
+                cmbgroup9.Text = sr.ReadLine
+                txtstartcell9.Text = sr.ReadLine()
+                txtstopcell9.Text = sr.ReadLine()
+                txtstarttime9.Text = sr.ReadLine
+                txtstoptime9.Text = sr.ReadLine
+
+                cmbgroup10.Text = sr.ReadLine
+                txtstartcell10.Text = sr.ReadLine()
+                txtstopcell10.Text = sr.ReadLine()
+                txtstarttime10.Text = sr.ReadLine
+                txtstoptime10.Text = sr.ReadLine
+
+                cmbgroup11.Text = sr.ReadLine
+                txtstartcell11.Text = sr.ReadLine()
+                txtstopcell11.Text = sr.ReadLine()
+                txtstarttime11.Text = sr.ReadLine
+                txtstoptime11.Text = sr.ReadLine
+
+                cmbgroup12.Text = sr.ReadLine
+                txtstartcell12.Text = sr.ReadLine()
+                txtstopcell12.Text = sr.ReadLine()
+                txtstarttime12.Text = sr.ReadLine
+                txtstoptime12.Text = sr.ReadLine
+                sr.Close()
+
+            Else
+                txtfirm.Text = ""
+                txtexcelpath.Text = ""
+                txtsheet.Text = ""
+                txttimer.Text = ""
+                chktime.Checked = False
+                txttime.Text = ""
+
+                ' With no settings file the line break defaults to CRLF.
+                rdcrlf.Checked = True
+                rdlf.Checked = False
+                cmbgroup1.Text = ""
+                txtstartcell1.Text = ""
+                txtstopcell1.Text = ""
+                txtstarttime1.Text = ""
+                txtstoptime1.Text = ""
+                cmbgroup2.Text = ""
+                txtstartcell2.Text = ""
+                txtstopcell2.Text = ""
+                txtstarttime2.Text = ""
+                txtstoptime2.Text = ""
+                cmbgroup3.Text = ""
+                txtstartcell3.Text = ""
+                txtstopcell3.Text = ""
+                txtstarttime3.Text = ""
+                txtstoptime3.Text = ""
+                cmbgroup4.Text = ""
+                txtstartcell4.Text = ""
+                txtstopcell4.Text = ""
+                txtstarttime4.Text = ""
+                txtstoptime4.Text = ""
+                cmbgroup4.Text = ""
+                txtstartcell4.Text = ""
+                txtstopcell4.Text = ""
+                txtstarttime4.Text = ""
+                txtstoptime4.Text = ""
+                cmbgroup5.Text = ""
+                txtstartcell5.Text = ""
+                txtstopcell5.Text = ""
+                txtstarttime5.Text = ""
+                txtstoptime5.Text = ""
+                cmbgroup6.Text = ""
+                txtstartcell6.Text = ""
+                txtstopcell6.Text = ""
+                txtstarttime6.Text = ""
+                txtstoptime6.Text = ""
+                cmbgroup7.Text = ""
+                txtstartcell7.Text = ""
+                txtstopcell7.Text = ""
+                txtstarttime7.Text = ""
+                txtstoptime7.Text = ""
+                cmbgroup8.Text = ""
+                txtstartcell8.Text = ""
+                txtstopcell8.Text = ""
+                txtstarttime8.Text = ""
+                txtstoptime8.Text = ""
+                cmbgroup9.Text = ""
+                txtstartcell9.Text = ""
+                txtstopcell9.Text = ""
+                txtstarttime9.Text = ""
+                txtstoptime9.Text = ""
+                cmbgroup10.Text = ""
+                txtstartcell10.Text = ""
+                txtstopcell10.Text = ""
+                txtstarttime10.Text = ""
+                txtstoptime10.Text = ""
+                cmbgroup11.Text = ""
+                txtstartcell11.Text = ""
+                txtstopcell11.Text = ""
+                txtstarttime11.Text = ""
+                txtstoptime11.Text = ""
+                cmbgroup12.Text = ""
+                txtstartcell12.Text = ""
+                txtstopcell12.Text = ""
+                txtstarttime12.Text = ""
+                txtstoptime12.Text = ""
+
+            End If
+            ' This sits inside the Try, so any earlier exception skips it and NextLineChar keeps
+            ' its previous value.
+            If (rdcrlf.Checked = True) Then
+                NextLineChar = vbCrLf
+            Else
+                NextLineChar = vbLf
+            End If
+        Catch ex As Exception
+
+        End Try
+
+    End Sub
+
+    Private Sub cmdpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        ' The filter shows "*.xls" as its label, but its pattern is "*.*", so every file is
+        ' listed.
+        OpenFileDialog1.InitialDirectory = "C:\"
+        OpenFileDialog1.Filter = "*.xls|*.*"
+        ' Because FileName is cleared first, a cancelled dialog writes an empty path into
+        ' txtexcelpath.
+        OpenFileDialog1.FileName = ""
+        OpenFileDialog1.ShowDialog()
+        txtexcelpath.Text = OpenFileDialog1.FileName
+
+    End Sub
+    ''' <summary>
+    ''' Builds one message from a worksheet range. It holds the optional header text, the optional
+    ''' current time, then each row's cells joined with no separator and ended by newlinestr, then
+    ''' the firm name as the last line. Returns Nothing on any error, including one inside a single
+    ''' cell.
+    ''' </summary>
+    Public Function retrivedata(ByVal startcell As String, ByVal stopcell As String) As String
+        Dim arrvalue As Object(,)
+
+
+        Dim datastr As String
+        Dim value As String
+        Try
+            ReDim arrvalue(25, 25)
+
+            ' Cell addresses must be one column letter followed by the row number. A two-letter
+            ' column such as "AA5" splits wrongly. Example: "B3" gives r1 "B" and r2 "3".
+            r1 = startcell.Substring(0, 1)
+            r2 = startcell.Substring(1)
+            r3 = stopcell.Substring(0, 1)
+            r4 = stopcell.Substring(1)
+
+            Dim rcnt As Integer
+            Dim ccnt As Integer
+
+            ' Example: "B3" to "D7" gives rcnt = 7 - 3 + 1 = 5 and ccnt = Asc("D") - Asc("B") + 1
+            ' = 3. The row texts are converted to numbers implicitly.
+            rcnt = r4 - r2 + 1
+            ccnt = Asc(r3) - Asc(r1) + 1
+            ' datastr starts as Nothing, and concatenation treats that as an empty string. The
+            ' header text has no line break of its own, so the time follows on the same line.
+            If txttime.Text <> "" Then
+                datastr = txttime.Text
+            End If
+            If chktime.Checked = True Then
+                ' "hh" is the 12-hour clock with no AM/PM mark, so 14:05 is written as "02:05".
+                datastr = datastr & Now.ToString("hh:mm") & newlinestr
+            End If
+
+            ' Range.Value returns a 1-based two-dimensional array when the range spans more than
+            ' one cell, which is why both loops start at 1.
+            arrvalue = wsheet.Range(startcell, stopcell).Value
+            For nr As Integer = 1 To rcnt
+                For nc As Integer = 1 To ccnt
+                    Try
+                        value = arrvalue(nr, nc)
+                        ' In VB a String compared with Nothing also counts as equal when it is "",
+                        ' so empty cells add nothing to the row.
+                        Select Case value
+                            Case Is = Nothing
+                            Case Else
+
+                                ' Replace acts on every occurrence, not only the matched end. For
+                                ' example, "2.00/4.00" ends with ".00" and becomes "2/4".
+                                If value.EndsWith(".00") Then
+                                    value = value.Replace(".00", "")
+                                End If
+                                If value.EndsWith(".0") Then
+                                    value = value.Replace(".0", "")
+                                End If
+                                If value.Contains(".00/") Then
+                                    value = value.Replace(".00/", "/")
+                                End If
+                                If value.Contains(".0/") Then
+                                    value = value.Replace(".0/", "/")
+                                End If
+                                If value.Contains(".00+") Then
+                                    value = value.Replace(".00+", "+")
+                                End If
+                                If value.Contains(".0+") Then
+                                    value = value.Replace(".0+", "+")
+                                End If
+
+
+                                If value.Contains(".00-") Then
+                                    value = value.Replace(".00-", "-")
+                                End If
+                                If value.Contains(".0-") Then
+                                    value = value.Replace(".0-", "-")
+                                End If
+                                ' These drop a trailing zero after the first decimal digit
+                                ' wherever it appears in the text. For example, "12.50" becomes
+                                ' "12.5".
+                                If value.Contains(".10") Then
+                                    value = value.Replace(".10", ".1")
+                                End If
+                                If value.Contains(".20") Then
+                                    value = value.Replace(".20", ".2")
+                                End If
+                                If value.Contains(".30") Then
+                                    value = value.Replace(".30", ".3")
+                                End If
+                                If value.Contains(".40") Then
+                                    value = value.Replace(".40", ".4")
+                                End If
+                                If value.Contains(".50") Then
+                                    value = value.Replace(".50", ".5")
+                                End If
+                                If value.Contains(".60") Then
+                                    value = value.Replace(".60", ".6")
+                                End If
+                                If value.Contains(".70") Then
+                                    value = value.Replace(".70", ".7")
+                                End If
+                                If value.Contains(".80") Then
+                                    value = value.Replace(".80", ".8")
+                                End If
+                                If value.Contains(".90") Then
+                                    value = value.Replace(".90", ".9")
+                                End If
+                                ' Trim removes spaces only at the two ends of each cell before it
+                                ' is appended.
+                                datastr = datastr & Trim(value)
+
+                        End Select
+
+
+                    Catch
+                        ' Leaving here returns Nothing and discards the text already built for
+                        ' earlier cells.
+                        Exit Function
+                    End Try
+
+                Next
+                ' Each worksheet row gets one line break, including the last row, before the firm
+                ' name.
+                datastr = datastr & newlinestr
+            Next
+            If txtfirm.Text <> "" Then
+                datastr = datastr & txtfirm.Text & newlinestr
+            End If
+            Return datastr
+        Catch ex As Exception
+
+        End Try
+
+    End Function
+    ''' <summary>
+    ''' Builds a message from a whole text file, with the same header, time and firm lines as
+    ''' retrivedata. A missing file gives "". When datafile is not empty, the result is written
+    ''' there and replaces its contents, so a missing source leaves that file holding just a line
+    ''' break. On error a message box is shown and Nothing is returned.
+    ''' </summary>
+    Public Function readtext(ByVal txtpath As String, ByVal datafile As String) As String
+        Dim datastr As String
+
+        Try
+
+            Dim filecheck As FileInfo
+            filecheck = New System.IO.FileInfo(txtpath)
+            If filecheck.Exists Then
+                If txttime.Text <> "" Then
+                    datastr = txttime.Text
+                End If
+                If chktime.Checked = True Then
+                    datastr = datastr & Now.ToString("hh:mm") & newlinestr
+                End If
+                Dim sr As StreamReader = New StreamReader(txtpath)
+                ' The file text is appended unchanged. The decimal tidying of retrivedata is not
+                ' applied here.
+                datastr = datastr & sr.ReadToEnd()
+                sr.Close()
+                datastr = datastr & newlinestr
+                If txtfirm.Text <> "" Then
+                    datastr = datastr & txtfirm.Text & newlinestr
+
+                End If
+            Else
+                datastr = ""
+            End If
+
+            If datafile <> "" Then
+                ' Reuses the form-level writer field. False replaces any earlier contents of
+                ' datafile.
+                sw = New StreamWriter(datafile, False)
+                sw.WriteLine(datastr)
+                sw.Close()
+
+            End If
+
+            Return (datastr)
+        Catch ex As Exception
+            MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.OkOnly, "ReadText")
+        End Try
+
+    End Function
+    ''' <summary>
+    ''' Stores the prepared message for a group, with line breaks converted to the selected style.
+    ''' Any earlier entry under the same name is replaced. Returns no value.
+    ''' </summary>
+    Public Function InsertGrMapData(ByVal GrName, ByVal msgUpdate)
+        Dim GrNm As String = GrName
+        Dim MsUp As String = msgUpdate
+        ' This local hides the form-level newlinestr within this method.
+        Dim newlinestr As String
+        Try
+
+            ' Removing the entry first lets Add take a group name that is already present.
+            If GroupMapData.ContainsKey(GrNm) = True Then
+                GroupMapData.Remove(GrNm)
+                newlinestr = MsUp
+                If rdcrlf.Checked = True Then
+                    ' CRLF is folded to LF before LF is expanded to CRLF, so existing CRLF pairs
+                    ' do not become CR CR LF. Example: "a" CRLF "b" LF "c" becomes "a" LF "b" LF
+                    ' "c", then "a" CRLF "b" CRLF "c".
+                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                    newlinestr = newlinestr.Replace(vbLf, vbCrLf)
+                Else
+                    ' LF mode only turns CRLF into LF. A lone CR stays as it is.
+                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                End If
+                GroupMapData.Add(GrNm, newlinestr)
+            Else
+                newlinestr = MsUp
+                If rdcrlf.Checked = True Then
+                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                    newlinestr = newlinestr.Replace(vbLf, vbCrLf)
+                Else
+                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                End If
+                GroupMapData.Add(GrNm, newlinestr)
+            End If
+        Catch ex As Exception
+            MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.OkOnly, "InsertGRoupMapData")
+        End Try
+
+    End Function
+
+End Class
