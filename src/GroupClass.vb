@@ -33,4 +33,46 @@ Public Class GroupClass
         thread.Close()
     End Sub
 
+    ''' <summary>
+    ''' The file-route twin of SameScriptThread: inside the start to stop window every active member
+    ''' gets Mes(mytab) through GenerateSMS, then it waits timediff minutes, checking gflag(mytab) once
+    ''' a minute.
+    ''' </summary>
+    Public Sub Generatesms()
+        Dim mcon As New OleDbConnection(constr)
+        Dim mcom As OleDbCommand
+        Dim mdr As OleDbDataReader
+        Dim p As Integer
+        mcon.Open()
+        While True
+            Try
+                If DateDiff(DateInterval.Second, Convert.ToDateTime(starttm), Now) > 0 And DateDiff(DateInterval.Second, Now, Convert.ToDateTime(stoptm)) > 0 Then
+                    mcom = New OleDbCommand("Select * from groupclient where groupname=? and active=True order by clientname", mcon)
+                    mcom.Parameters.AddWithValue("@groupname", group)
+                    mdr = mcom.ExecuteReader
+                    While mdr.Read
+                        mobile = mdr("mobileno")
+                        msg = Mes(mytab)
+                        MainModule.GenerateSMS(mobile, msg)
+                    End While
+                    mdr.Close()
+                    globaltext += "Generated SMS for Group " & group & " at " & Now & vbNewLine
+                    For p = 1 To timediff
+                        System.Threading.Thread.Sleep(60000)
+                        If gflag(mytab) = True Then Exit Sub
+                    Next
+                Else
+                    System.Threading.Thread.Sleep(60000)
+                    If gflag(mytab) = True Then Exit Sub
+                End If
+            Catch ex As Exception
+                globaltext += "Error in Fixed Group " & group & " at " & Now & " " & ex.Message & vbNewLine
+                For p = 1 To timediff
+                    System.Threading.Thread.Sleep(60000)
+                    If gflag(mytab) = True Then Exit Sub
+                Next
+            End Try
+        End While
+    End Sub
+
 End Class

@@ -105,7 +105,7 @@ Module MainModule
     Public gFlag1 As Boolean
     Public gReminder As Boolean
     Function fileexist(ByVal f) As Object
-        Dim i As New FileInfo(f)
+        Dim i As New FileInfo(IO.Path.GetFullPath(f))
         If i.Exists = True Then
             Return (True)
         Else

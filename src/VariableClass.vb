@@ -38,4 +38,52 @@ Public Class VariableClass
 
 
 
+    ''' <summary>
+    ''' The file-route twin of VarSameScriptThread: once a minute, a slot of t that lies after the
+    ''' stored LastTime and before now is due; inside the start to stop window every active member
+    ''' then gets Mes(mytab) through GenerateSMS and LastTime is stamped.
+    ''' </summary>
+    Public Sub Generatesms()
+        Dim mcon As New OleDbConnection(constr)
+        Dim mcom As OleDbCommand
+        Dim mdr As OleDbDataReader
+        Dim j As Integer
+        mcon.Open()
+        While True
+            Try
+                For j = 0 To UBound(t)
+                    mcom = New OleDbCommand("Select LastTime from Variablegroup where groupname=?", mcon)
+                    mcom.Parameters.AddWithValue("@groupname", group)
+                    mdr = mcom.ExecuteReader()
+                    mdr.Read()
+                    Dim lasttm As String = mdr.GetDateTime(0).ToString()
+                    mdr.Close()
+                    If DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Convert.ToDateTime(lasttm)) < 0 And DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Now) > 0 Then
+                        Exit For
+                    End If
+                Next
+                If j <= UBound(t) And DateDiff(DateInterval.Second, Convert.ToDateTime(starttm), Now) > 0 And DateDiff(DateInterval.Second, Now, Convert.ToDateTime(stoptm)) > 0 Then
+                    mcom = New OleDbCommand("Select * from groupclient where groupname=? and active=True order by clientname ", mcon)
+                    mcom.Parameters.AddWithValue("@groupname", group)
+                    mdr = mcom.ExecuteReader()
+                    While mdr.Read()
+                        mobile = mdr.Item("mobileno")
+                        msg = Mes(mytab)
+                        MainModule.GenerateSMS(mobile, msg)
+                    End While
+                    mdr.Close()
+                    mcom = New OleDbCommand("update Variablegroup set LastTime=? where Groupname=? ", mcon)
+                    mcom.Parameters.AddWithValue("@LastTime", CStr(Now))
+                    mcom.Parameters.AddWithValue("@Groupname", group)
+                    mcom.ExecuteNonQuery()
+                    globaltext = globaltext & "Generated SMS for Group " & group & " at " & Now & vbCrLf
+                End If
+            Catch ex As Exception
+                globaltext = globaltext & "Error in Variable Group " & group & " at " & Now & " " & ex.Message & vbCrLf
+            End Try
+            Threading.Thread.Sleep(60000)
+            If gflag(mytab) = True Then Exit While
+        End While
+    End Sub
+
 End Class

@@ -11,13 +11,12 @@ Partial Public Class frmMain
 
 #End Region
 
-    Private Sub mnuclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuclient.Click
         Client = New frmClient1()
         Client.Show()
     End Sub
 
-    Private Sub mnuexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub mnuexit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuexit.Click
         error_mes = ""
         ' An enabled stop-extract button means extraction is running, and exit is refused until it
         ' is stopped.
@@ -39,7 +38,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveToFile()
 
         If Not excelApp Is Nothing Then
@@ -111,7 +110,7 @@ Partial Public Class frmMain
 
 
     End Sub
-    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             first = True
 
@@ -163,6 +162,12 @@ Partial Public Class frmMain
             If dr.Read = True Then
                 SendTP = dr("sendtype").ToString
                 AudioFilePath = dr("folderpath").ToString
+                If dr("sendbirthann") = True Then
+                    C_Reminder = New ReminderClass
+                    thr_r = New Thread(AddressOf C_Reminder.Check)
+                    thr_r.IsBackground = True
+                    thr_r.Start()
+                End If
             End If
             dr.Close()
 

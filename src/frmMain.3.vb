@@ -533,4 +533,148 @@ Partial Public Class frmMain
 
     End Function
 
+    ''' <summary>
+    ''' The control of tab 1 to 12 whose name is the given prefix followed by the tab number.
+    ''' </summary>
+    Function Tool(ByVal name As String, ByVal tab As Integer) As Control
+        Return Me.Controls.Find(name & tab, True)(0)
+    End Function
+
+    ''' <summary>
+    ''' Every tab's Start Sending Server and Send SMS buttons.
+    ''' </summary>
+    Sub StartSendSet(ByVal enable As Boolean)
+        For tab As Integer = 1 To 12
+            Tool("cmdstartsend", tab).Enabled = enable
+            Tool("cmdsend", tab).Enabled = enable
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Every tab's Stop Sending Server button.
+    ''' </summary>
+    Sub StopSendSet(ByVal enable As Boolean)
+        For tab As Integer = 1 To 12
+            Tool("cmdstopsend", tab).Enabled = enable
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The tab's group, start and end time and start and end cell boxes, locked while its server
+    ''' runs.
+    ''' </summary>
+    Sub MakeTools(ByVal tab As Integer, ByVal enable As Boolean)
+        Tool("cmbgroup", tab).Enabled = enable
+        Tool("txtstarttime", tab).Enabled = enable
+        Tool("txtstoptime", tab).Enabled = enable
+        Tool("txtstartcell", tab).Enabled = enable
+        Tool("txtstopcell", tab).Enabled = enable
+    End Sub
+
+    ''' <summary>
+    ''' Sends the message now to the group's active members: through the internet in batches of
+    ''' MobileRequest numbers, or as one queue file per number.
+    ''' </summary>
+    Public Sub SendSMSToAll(ByVal group As String, ByVal message As String)
+        Dim mobilestr As String = ""
+        count = 0
+        CheckActiveGroupClients()
+        com = New OleDbCommand("select mobileno from groupclient where groupname=? and active=True order by clientname", con)
+        com.Parameters.AddWithValue("@groupname", group)
+        dr = com.ExecuteReader
+        While dr.Read
+            If ThruInternet = True Then
+                mobile = dr.Item(0)
+                If MobileFormat = "International" Then
+                    mobile = "91" & mobile
+                End If
+                If mobilestr = "" Then
+                    mobilestr = mobile
+                Else
+                    mobilestr = mobilestr & "," & mobile
+                End If
+                CheckInternetExpire(dr.Item(0))
+                sCounter += 1
+                count += 1
+                If count >= MobileRequest Then
+                    MakeWebRequest(mobilestr, message)
+                    count = 0
+                    mobilestr = ""
+                End If
+            Else
+                GenerateSMS(dr.Item(0), message)
+            End If
+        End While
+        dr.Close()
+        If mobilestr <> "" Then
+            MakeWebRequest(mobilestr, message)
+        End If
+        globaltext = globaltext & "Sent SMS to Group " & group & " at " & Now & vbCrLf
+    End Sub
+
+    ''' <summary>
+    ''' Starts the tab's sending server: ThreadCount internet workers, or one queue-file worker,
+    ''' for a fixed or a variable group, each on a background thread.
+    ''' </summary>
+    Sub StartSend(ByVal tab As Integer)
+        Dim group As String = Tool("cmbgroup", tab).Text
+        starttime = Tool("txtstarttime", tab).Text
+        stoptime = Tool("txtstoptime", tab).Text
+        If group = "" Or starttime = "" Or stoptime = "" Then
+            MsgBox("Please Enter Group, Start Time and End Time", MsgBoxStyle.OkOnly, "Start Sending")
+            Exit Sub
+        End If
+        Mes(tab) = Tool("rtfmessage", tab).Text
+        gflag(tab) = False
+        com = New OleDbCommand("select * from fixedgroup where groupname=?", con)
+        com.Parameters.AddWithValue("@groupname", group)
+        dr = com.ExecuteReader
+        Dim isfixed As Boolean = dr.Read
+        Dim timediff As Object = Nothing
+        If isfixed Then timediff = dr("timedifference")
+        dr.Close()
+        If Not isfixed Then
+            com = New OleDbCommand("select * from variablegroup where groupname=?", con)
+            com.Parameters.AddWithValue("@groupname", group)
+            dr = com.ExecuteReader
+            If dr.Read Then timediff = dr("timedifference").ToString
+            dr.Close()
+        End If
+        Dim s As Integer = 0
+        If ThruInternet = True Then
+            For n As Integer = 0 To ThreadCount - 1
+                If isfixed Then
+                    Do While thr_same_scr(s) IsNot Nothing AndAlso thr_same_scr(s).IsAlive
+                        s += 1
+                    Loop
+                    C_same_scr(s) = New SameScriptThread(group, ThreadCount, n, timediff, starttime, stoptime, tab)
+                    thr_same_scr(s) = New Thread(AddressOf C_same_scr(s).Generatesms)
+                    thr_same_scr(s).IsBackground = True
+                    thr_same_scr(s).Start()
+                Else
+                    Do While thr_var_same_scr(s) IsNot Nothing AndAlso thr_var_same_scr(s).IsAlive
+                        s += 1
+                    Loop
+                    C_var_same_scr(s) = New VarSameScriptThread(group, ThreadCount, n, timediff, starttime, stoptime, tab)
+                    thr_var_same_scr(s) = New Thread(AddressOf C_var_same_scr(s).Generatesms)
+                    thr_var_same_scr(s).IsBackground = True
+                    thr_var_same_scr(s).Start()
+                End If
+            Next
+        ElseIf isfixed Then
+            C_Send(tab) = New GroupClass(group, starttime, stoptime, tab)
+            thr_g(tab) = New Thread(AddressOf C_Send(tab).Generatesms)
+            thr_g(tab).IsBackground = True
+            thr_g(tab).Start()
+        Else
+            C_SendVar(tab) = New VariableClass(group, starttime, stoptime, tab)
+            thr_v(tab) = New Thread(AddressOf C_SendVar(tab).Generatesms)
+            thr_v(tab).IsBackground = True
+            thr_v(tab).Start()
+        End If
+        MakeTools(tab, False)
+        Tool("cmdstartsend", tab).Enabled = False
+        Tool("cmdstopsend", tab).Enabled = True
+    End Sub
+
 End Class
