@@ -57,7 +57,7 @@ Partial Class frmAboutUs1
         Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label6.Location = New System.Drawing.Point(24, 78)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(161, 16)
+        Me.Label6.Size = New System.Drawing.Size(160, 16)
         Me.Label6.TabIndex = 2
         Me.Label6.Text = "Brasatix @ Sampletown"
         '
@@ -66,7 +66,7 @@ Partial Class frmAboutUs1
         Me.Label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.Location = New System.Drawing.Point(24, 102)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(171, 16)
+        Me.Label5.Size = New System.Drawing.Size(160, 16)
         Me.Label5.TabIndex = 3
         Me.Label5.Text = "Phone: +1-555-0100"
         '
@@ -75,25 +75,25 @@ Partial Class frmAboutUs1
         Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.Location = New System.Drawing.Point(24, 118)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(171, 16)
+        Me.Label4.Size = New System.Drawing.Size(160, 16)
         Me.Label4.TabIndex = 4
         Me.Label4.Text = "Mobile: +1 555 0101"
         '
         'Label7
         '
         Me.Label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label7.Location = New System.Drawing.Point(210, 102)
+        Me.Label7.Location = New System.Drawing.Point(190, 102)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(178, 16)
+        Me.Label7.Size = New System.Drawing.Size(205, 16)
         Me.Label7.TabIndex = 5
         Me.Label7.Text = "Website: www.vendor.example"
         '
         'Label8
         '
         Me.Label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label8.Location = New System.Drawing.Point(210, 118)
+        Me.Label8.Location = New System.Drawing.Point(190, 118)
         Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(178, 16)
+        Me.Label8.Size = New System.Drawing.Size(205, 16)
         Me.Label8.TabIndex = 6
         Me.Label8.Text = "Email: info@vendor.example"
         '

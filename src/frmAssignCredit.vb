@@ -1,8 +1,4 @@
 Public Class frmAssignCredit
-    Private Sub frmAssignCredit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        dtpstart.Text = Now
-        dtpend.Text = Now
-    End Sub
     Private Sub dtpstart_CloseUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpstart.CloseUp
         ' The picker uses Short format, so the text box gets the short-date text in the current
         ' culture, the same text Client Management stores.

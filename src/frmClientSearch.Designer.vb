@@ -136,7 +136,6 @@ Partial Class frmClientSearch
         '
         'frmClientSearch
         '
-        Me.AcceptButton = Me.cmdsearch
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.SeaShell

@@ -61,7 +61,7 @@ Partial Class frmExpireMessage
         '
         Me.cmdsave.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdsave.ForeColor = System.Drawing.Color.Purple
-        Me.cmdsave.Location = New System.Drawing.Point(60, 72)
+        Me.cmdsave.Location = New System.Drawing.Point(70, 72)
         Me.cmdsave.Name = "cmdsave"
         Me.cmdsave.Size = New System.Drawing.Size(69, 25)
         Me.cmdsave.TabIndex = 1
@@ -71,7 +71,7 @@ Partial Class frmExpireMessage
         '
         Me.cmdclose.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.cmdclose.ForeColor = System.Drawing.Color.Purple
-        Me.cmdclose.Location = New System.Drawing.Point(150, 72)
+        Me.cmdclose.Location = New System.Drawing.Point(160, 72)
         Me.cmdclose.Name = "cmdclose"
         Me.cmdclose.Size = New System.Drawing.Size(70, 25)
         Me.cmdclose.TabIndex = 2
@@ -82,7 +82,7 @@ Partial Class frmExpireMessage
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.SeaShell
-        Me.ClientSize = New System.Drawing.Size(280, 110)
+        Me.ClientSize = New System.Drawing.Size(300, 110)
         Me.Controls.Add(Me.cmdclose)
         Me.Controls.Add(Me.cmdsave)
         Me.Controls.Add(Me.Label2)
