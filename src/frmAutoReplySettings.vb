@@ -84,13 +84,13 @@ Public Class frmAutoReplySettings
                 ' If neither option is checked, nothing is written but the success message still
                 ' shows.
                 If rdbValidDays.Checked = True Then
-                    com1 = New OleDbCommand("INSERT INTO AutoReplySettings VALUES(True,False," & Val(txtValidDays.Text) & ",?,?,?,?,?,?)", con)
+                    com1 = New OleDbCommand("INSERT INTO AutoReplySettings (ActiveValidDays,ActiveSMSCredit,ValidDays,WelcomeMsgDate,ValidityExpMsg,CreditExpMsg,welcomeaudio,validityaudio,creditaudio) VALUES(True,False," & Val(txtValidDays.Text) & ",?,?,?,?,?,?)", con)
                     AddTextParameters(com1)
                     com1.ExecuteNonQuery()
                 End If
 
                 If rdbSMSCredit.Checked = True Then
-                    com1 = New OleDbCommand("INSERT INTO AutoReplySettings VALUES(False,True," & Val(txtSMSCredit.Text) & ",?,?,?,?,?,?)", con)
+                    com1 = New OleDbCommand("INSERT INTO AutoReplySettings (ActiveValidDays,ActiveSMSCredit,SMSCredit,WelcomeMsgCredit,ValidityExpMsg,CreditExpMsg,welcomeaudio,validityaudio,creditaudio) VALUES(False,True," & Val(txtSMSCredit.Text) & ",?,?,?,?,?,?)", con)
                     AddTextParameters(com1)
                     com1.ExecuteNonQuery()
                 End If

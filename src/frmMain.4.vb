@@ -774,7 +774,7 @@ Public Class MyHandler
                             If drr.Read = True Then
                                 misscallrply = drr.GetValue(7).ToString
                                 audiomsg1 = drr.GetValue(10).ToString
-                                misscallrply = misscallrply.Replace("<credit>", dr.GetValue(6))
+                                misscallrply = misscallrply.Replace("<credit>", dr.GetValue(8))
                                 ' Voice output is queued only for "Audio" or "Both"; the text
                                 ' reply is returned either way. The dedicated audio text is used
                                 ' when set, else the text reply.
