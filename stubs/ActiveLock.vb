@@ -5,7 +5,6 @@
 ' start as one use and saves the record; later controls in the same process read the same values.
 ' Registration always refuses: no key is made or accepted here, so Dialog's 50-use, 15-day and
 ' clock-back rules always apply.
-Imports System.Globalization
 
 Namespace Global.Axactivelock1884
 
@@ -110,9 +109,9 @@ Namespace Global.Axactivelock1884
                     Dim file As String = System.IO.Path.Combine(Application.StartupPath, RecordName)
                     If System.IO.File.Exists(file) Then
                         Dim lines() As String = System.IO.File.ReadAllLines(file)
-                        sFirstUse = Date.Parse(lines(0), CultureInfo.InvariantCulture, DateTimeStyles.RoundtripKind)
-                        sCounter = Integer.Parse(lines(1), CultureInfo.InvariantCulture)
-                        sLastRun = Date.Parse(lines(2), CultureInfo.InvariantCulture, DateTimeStyles.RoundtripKind)
+                        sFirstUse = Date.Parse(lines(0), System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.RoundtripKind)
+                        sCounter = Integer.Parse(lines(1), System.Globalization.CultureInfo.InvariantCulture)
+                        sLastRun = Date.Parse(lines(2), System.Globalization.CultureInfo.InvariantCulture, System.Globalization.DateTimeStyles.RoundtripKind)
                     Else
                         sFirstUse = started
                         sCounter = 0
@@ -123,9 +122,9 @@ Namespace Global.Axactivelock1884
                     Dim saved As Date = sLastRun
                     If started > saved Then saved = started
                     System.IO.File.WriteAllLines(file, New String() { _
-                        sFirstUse.ToString("o", CultureInfo.InvariantCulture), _
-                        sCounter.ToString(CultureInfo.InvariantCulture), _
-                        saved.ToString("o", CultureInfo.InvariantCulture)})
+                        sFirstUse.ToString("o", System.Globalization.CultureInfo.InvariantCulture), _
+                        sCounter.ToString(System.Globalization.CultureInfo.InvariantCulture), _
+                        saved.ToString("o", System.Globalization.CultureInfo.InvariantCulture)})
                 Catch ex As Exception
                     sFirstUse = started.AddDays(-15)
                     sCounter = 51

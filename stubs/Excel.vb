@@ -1,9 +1,6 @@
 ' Stand-in for Microsoft Excel's interop (Microsoft.Office.Interop.Excel): only the members the
 ' program calls, reading and writing the workbook file (.xls, or .xlsx) through the NPOI library.
 ' There is no Excel process or window.
-Imports System.IO
-Imports NPOI.SS.UserModel
-Imports NPOI.SS.Util
 
 Namespace Global.Microsoft.Office.Interop.Excel
 
@@ -36,13 +33,13 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
     Public Class Workbook
         Private ReadOnly path As String
-        Private ReadOnly book As IWorkbook
+        Private ReadOnly book As NPOI.SS.UserModel.IWorkbook
 
         Friend Sub New(ByVal Filename As String)
             path = Filename
             ' The whole file is read and released at once, so Save can write it back in place.
-            Using fs As New FileStream(Filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-                book = WorkbookFactory.Create(fs)
+            Using fs As New System.IO.FileStream(Filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
+                book = NPOI.SS.UserModel.WorkbookFactory.Create(fs)
             End Using
         End Sub
 
@@ -51,7 +48,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' </summary>
         Public ReadOnly Property Worksheets(ByVal Index As Object) As Worksheet
             Get
-                Dim sheet As ISheet = book.GetSheet(CStr(Index))
+                Dim sheet As NPOI.SS.UserModel.ISheet = book.GetSheet(CStr(Index))
                 If sheet Is Nothing Then
                     Throw New ArgumentException("The workbook " & path & " has no sheet named """ & CStr(Index) & """.")
                 End If
@@ -69,7 +66,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' Writes the workbook back to the file it was opened from.
         ''' </summary>
         Public Sub Save()
-            Using fs As New FileStream(path, FileMode.Create, FileAccess.Write)
+            Using fs As New System.IO.FileStream(path, System.IO.FileMode.Create, System.IO.FileAccess.Write)
                 book.Write(fs)
             End Using
         End Sub
@@ -87,9 +84,9 @@ Namespace Global.Microsoft.Office.Interop.Excel
     End Class
 
     Public Class Worksheet
-        Private ReadOnly sheet As ISheet
+        Private ReadOnly sheet As NPOI.SS.UserModel.ISheet
 
-        Friend Sub New(ByVal sheet As ISheet)
+        Friend Sub New(ByVal sheet As NPOI.SS.UserModel.ISheet)
             Me.sheet = sheet
         End Sub
 
@@ -101,7 +98,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 If Cell2 Is Nothing Then
                     Cell2 = Cell1
                 End If
-                Return New Range(sheet, New CellReference(CStr(Cell1).ToUpper), New CellReference(CStr(Cell2).ToUpper))
+                Return New Range(sheet, New NPOI.SS.Util.CellReference(CStr(Cell1).ToUpper), New NPOI.SS.Util.CellReference(CStr(Cell2).ToUpper))
             End Get
         End Property
 
@@ -110,10 +107,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
     End Class
 
     Public Class Range
-        Private ReadOnly sheet As ISheet
+        Private ReadOnly sheet As NPOI.SS.UserModel.ISheet
         Private ReadOnly firstRow, firstCol, lastRow, lastCol As Integer
 
-        Friend Sub New(ByVal sheet As ISheet, ByVal cell1 As CellReference, ByVal cell2 As CellReference)
+        Friend Sub New(ByVal sheet As NPOI.SS.UserModel.ISheet, ByVal cell1 As NPOI.SS.Util.CellReference, ByVal cell2 As NPOI.SS.Util.CellReference)
             Me.sheet = sheet
             firstRow = Math.Min(cell1.Row, cell2.Row)
             lastRow = Math.Max(cell1.Row, cell2.Row)
@@ -144,17 +141,17 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Set(ByVal value As Object)
                 Dim text As String = CStr(value)
                 For r As Integer = firstRow To lastRow
-                    Dim row As IRow = sheet.GetRow(r)
+                    Dim row As NPOI.SS.UserModel.IRow = sheet.GetRow(r)
                     If row Is Nothing Then
                         row = sheet.CreateRow(r)
                     End If
                     For c As Integer = firstCol To lastCol
-                        Dim cell As ICell = row.GetCell(c)
+                        Dim cell As NPOI.SS.UserModel.ICell = row.GetCell(c)
                         If cell Is Nothing Then
                             cell = row.CreateCell(c)
                         End If
                         If text = "" Then
-                            cell.SetCellType(CellType.Blank)
+                            cell.SetCellType(NPOI.SS.UserModel.CellType.Blank)
                         Else
                             cell.SetCellValue(text)
                         End If
@@ -167,27 +164,27 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' A formula cell gives its last calculated result; an error cell gives Nothing.
         ''' </summary>
         Private Function CellValue(ByVal r As Integer, ByVal c As Integer) As Object
-            Dim row As IRow = sheet.GetRow(r)
+            Dim row As NPOI.SS.UserModel.IRow = sheet.GetRow(r)
             If row Is Nothing Then
                 Return Nothing
             End If
-            Dim cell As ICell = row.GetCell(c)
+            Dim cell As NPOI.SS.UserModel.ICell = row.GetCell(c)
             If cell Is Nothing Then
                 Return Nothing
             End If
-            Dim kind As CellType = cell.CellType
-            If kind = CellType.Formula Then
+            Dim kind As NPOI.SS.UserModel.CellType = cell.CellType
+            If kind = NPOI.SS.UserModel.CellType.Formula Then
                 kind = cell.CachedFormulaResultType
             End If
             Select Case kind
-                Case CellType.Numeric
-                    If DateUtil.IsCellDateFormatted(cell) Then
+                Case NPOI.SS.UserModel.CellType.Numeric
+                    If NPOI.SS.UserModel.DateUtil.IsCellDateFormatted(cell) Then
                         Return cell.DateCellValue
                     End If
                     Return cell.NumericCellValue
-                Case CellType.String
+                Case NPOI.SS.UserModel.CellType.String
                     Return cell.StringCellValue
-                Case CellType.Boolean
+                Case NPOI.SS.UserModel.CellType.Boolean
                     Return cell.BooleanCellValue
                 Case Else
                     Return Nothing

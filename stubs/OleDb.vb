@@ -3,22 +3,19 @@
 ' The Access SQL is translated (delete * from, #date#, True/False, ? parameters by position), and
 ' DateDiff, CDate, Date, Month and Day are SQLite functions computed with VB's own DateDiff/CDate.
 ' Dates are stored as the text the program writes (CStr of a Date).
-Imports System.Text
-Imports System.Text.RegularExpressions
-Imports Mono.Data.Sqlite
 
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Public Property ConnectionString As String
-        Friend Sqlite As SqliteConnection
+        Friend Sqlite As Global.Mono.Data.Sqlite.SqliteConnection
 
         Shared Sub New()
-            SqliteFunction.RegisterFunction(GetType(JetDateDiff))
-            SqliteFunction.RegisterFunction(GetType(JetCDate))
-            SqliteFunction.RegisterFunction(GetType(JetDate))
-            SqliteFunction.RegisterFunction(GetType(JetMonth))
-            SqliteFunction.RegisterFunction(GetType(JetDay))
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetDateDiff))
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetCDate))
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetDate))
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetMonth))
+            Global.Mono.Data.Sqlite.SqliteFunction.RegisterFunction(GetType(JetDay))
         End Sub
 
         Public Sub New()
@@ -44,9 +41,9 @@ Namespace Global.System.Data.OleDb
                 End If
             Next
             ' WAL: readers never block a writer; the busy timeout lets writers on other threads wait.
-            Sqlite = New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
+            Sqlite = New Global.Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
             Sqlite.Open()
-            Using c As New SqliteCommand("PRAGMA busy_timeout=10000", Sqlite)
+            Using c As New Global.Mono.Data.Sqlite.SqliteCommand("PRAGMA busy_timeout=10000", Sqlite)
                 c.ExecuteNonQuery()
             End Using
         End Sub
@@ -77,20 +74,20 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Function ExecuteNonQuery() As Integer
-            Using c As SqliteCommand = Build()
+            Using c As Global.Mono.Data.Sqlite.SqliteCommand = Build()
                 Return c.ExecuteNonQuery()
             End Using
         End Function
 
         ' Also runs INSERTs and UPDATEs, as the program uses it that way.
         Public Function ExecuteReader() As OleDbDataReader
-            Using c As SqliteCommand = Build()
+            Using c As Global.Mono.Data.Sqlite.SqliteCommand = Build()
                 Return New OleDbDataReader(c.ExecuteReader())
             End Using
         End Function
 
-        Friend Function Build() As SqliteCommand
-            Dim c As New SqliteCommand(ToSqlite(mSql), mCon.Sqlite)
+        Friend Function Build() As Global.Mono.Data.Sqlite.SqliteCommand
+            Dim c As New Global.Mono.Data.Sqlite.SqliteCommand(ToSqlite(mSql), mCon.Sqlite)
             For i As Integer = 0 To Parameters.Values.Count - 1
                 Dim v As Object = Parameters.Values(i)
                 If v Is Nothing Then
@@ -108,8 +105,8 @@ Namespace Global.System.Data.OleDb
         ' Access SQL to SQLite, outside quoted text: delete * from, #date# to 'date',
         ' True/False to 1/0, each ? to @p0, @p1, ... in order.
         Private Shared Function ToSqlite(ByVal sql As String) As String
-            sql = Regex.Replace(sql, "^\s*delete\s+\*\s+from\b", "delete from", RegexOptions.IgnoreCase)
-            Dim sb As New StringBuilder
+            sql = Global.System.Text.RegularExpressions.Regex.Replace(sql, "^\s*delete\s+\*\s+from\b", "delete from", Global.System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim sb As New Global.System.Text.StringBuilder
             Dim n As Integer = 0
             Dim i As Integer = 0
             Do While i < sql.Length
@@ -154,7 +151,7 @@ Namespace Global.System.Data.OleDb
         Private ReadOnly mRows As New List(Of Object())
         Private mPos As Integer = -1
 
-        Friend Sub New(ByVal r As SqliteDataReader)
+        Friend Sub New(ByVal r As Global.Mono.Data.Sqlite.SqliteDataReader)
             For i As Integer = 0 To r.FieldCount - 1
                 mNames.Add(r.GetName(i))
                 mTypes.Add(If(r.GetFieldType(i) Is GetType(Single), GetType(Double), r.GetFieldType(i)))
@@ -234,44 +231,44 @@ Namespace Global.System.Data.OleDb
     End Class
 
     ' Access functions; text that is no date gives NULL.
-    <SqliteFunction(Name:="DateDiff", Arguments:=3, FuncType:=FunctionType.Scalar)>
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="DateDiff", Arguments:=3, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
     Friend Class JetDateDiff
-        Inherits SqliteFunction
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If Not IsDate(args(1)) Or Not IsDate(args(2)) Then Return DBNull.Value
             Return DateDiff(CStr(args(0)), CDate(args(1)), CDate(args(2)))
         End Function
     End Class
 
-    <SqliteFunction(Name:="CDate", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="CDate", Arguments:=1, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
     Friend Class JetCDate
-        Inherits SqliteFunction
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If Not IsDate(args(0)) Then Return DBNull.Value
             Return CStr(CDate(args(0)))
         End Function
     End Class
 
-    <SqliteFunction(Name:="Date", Arguments:=0, FuncType:=FunctionType.Scalar)>
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="Date", Arguments:=0, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
     Friend Class JetDate
-        Inherits SqliteFunction
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             Return CStr(Now.Date)
         End Function
     End Class
 
-    <SqliteFunction(Name:="Month", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="Month", Arguments:=1, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
     Friend Class JetMonth
-        Inherits SqliteFunction
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If Not IsDate(args(0)) Then Return DBNull.Value
             Return Month(CDate(args(0)))
         End Function
     End Class
 
-    <SqliteFunction(Name:="Day", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    <Global.Mono.Data.Sqlite.SqliteFunction(Name:="Day", Arguments:=1, FuncType:=Global.Mono.Data.Sqlite.FunctionType.Scalar)>
     Friend Class JetDay
-        Inherits SqliteFunction
+        Inherits Global.Mono.Data.Sqlite.SqliteFunction
         Public Overrides Function Invoke(ByVal args() As Object) As Object
             If Not IsDate(args(0)) Then Return DBNull.Value
             Return Microsoft.VisualBasic.DateAndTime.Day(CDate(args(0)))

@@ -1,11 +1,10 @@
 ' Stand-in for the RedCorona HTTP server library: a small server on System.Net.HttpListener
 ' that hands each request to its handlers in turn and sends back the response's Content.
-Imports System.Net
 
 Namespace Global.RedCorona.Net
     Public Class HttpServer
         Public ReadOnly Handlers As New List(Of SubstitutingFileReader)
-        Private listener As New HttpListener
+        Private listener As New System.Net.HttpListener
 
         Public Sub New(ByVal port As Integer)
             listener.Prefixes.Add("http://*:" & port & "/")
@@ -18,7 +17,7 @@ Namespace Global.RedCorona.Net
         Private Sub Listen()
             While listener.IsListening
                 Try
-                    Dim ctx As HttpListenerContext = listener.GetContext()
+                    Dim ctx As System.Net.HttpListenerContext = listener.GetContext()
                     Dim request As New HttpRequest
                     request.Url = ctx.Request.RawUrl
                     For Each key As String In ctx.Request.QueryString.AllKeys

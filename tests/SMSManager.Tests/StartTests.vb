@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The start chain: the trial dialog and its rules, then Demo opening the main window.
 ''' </summary>
