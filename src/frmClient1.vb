@@ -56,14 +56,14 @@ Public Class frmClient1
         txtothernos.Clear()
         cmbclitype.Text = cmbclitype.Items(0)
         txtstart.Clear()
-        dtpstart.Text = Now
+        dtpstart.Value = Now
         txtend.Clear()
-        dtpend.Text = Now
+        dtpend.Value = Now
         txtsmscredit.Clear()
         txtbirth.Clear()
         txtannvr.Clear()
-        dtpbirth.Text = Now
-        dtpannvr.Text = Now
+        dtpbirth.Value = Now
+        dtpannvr.Value = Now
         cmbpayment.Text = cmbpayment.Items(1)
         txtremarks.Clear()
         chkactive.Checked = False

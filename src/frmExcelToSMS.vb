@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Public Class frmExcelToSMS
 
     ''' <summary>
@@ -8,14 +7,14 @@ Public Class frmExcelToSMS
     Public Sub FillGroup()
         cmbgroup.Items.Clear()
 
-        com = New OleDbCommand("select * from FixedGroup order by groupname", con)
+        com = New OleDb.OleDbCommand("select * from FixedGroup order by groupname", con)
         dr = com.ExecuteReader
         While dr.Read
             cmbgroup.Items.Add(dr.Item("groupname"))
         End While
         dr.Close()
 
-        com = New OleDbCommand("select * from VariableGroup order by groupname", con)
+        com = New OleDb.OleDbCommand("select * from VariableGroup order by groupname", con)
         dr = com.ExecuteReader
         While dr.Read
             cmbgroup.Items.Add(dr.Item("groupname"))

@@ -1,4 +1,3 @@
-Imports System.IO
 Public Class frmExpireMessage
     ''' <summary>
     ''' The number lives on the first line of Settings1.txt, where CheckExpire and
@@ -6,9 +5,9 @@ Public Class frmExpireMessage
     ''' </summary>
     Private Sub frmExpireMessage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim f As New FileInfo(AppPath & "\Settings1.txt")
+            Dim f As New IO.FileInfo(AppPath & "\Settings1.txt")
             If f.Exists = True Then
-                Dim s As New StreamReader(AppPath & "\Settings1.txt")
+                Dim s As New IO.StreamReader(AppPath & "\Settings1.txt")
                 txtmobileno.Text = s.ReadLine
                 s.Close()
             End If
@@ -24,7 +23,7 @@ Public Class frmExpireMessage
                 Exit Try
             End If
             ' Without an append flag the writer replaces the file, so the number is its first line.
-            Dim sw As New StreamWriter(AppPath & "\Settings1.txt")
+            Dim sw As New IO.StreamWriter(AppPath & "\Settings1.txt")
             sw.WriteLine(Trim(txtmobileno.Text))
             sw.Close()
             MsgBox("Record Saved", , "Save Record")

@@ -460,16 +460,16 @@ Partial Public Class frmMain
                     datastr = txttime.Text
                 End If
                 If chktime.Checked = True Then
-                    datastr = datastr & Now.ToString("hh:mm") & newlinestr
+                    datastr = datastr & Now.ToString("hh:mm") & NextLineChar
                 End If
                 Dim sr As StreamReader = New StreamReader(txtpath)
                 ' The file text is appended unchanged. The decimal tidying of retrivedata is not
                 ' applied here.
                 datastr = datastr & sr.ReadToEnd()
                 sr.Close()
-                datastr = datastr & newlinestr
+                datastr = datastr & NextLineChar
                 If txtfirm.Text <> "" Then
-                    datastr = datastr & txtfirm.Text & newlinestr
+                    datastr = datastr & txtfirm.Text & NextLineChar
 
                 End If
             Else

@@ -313,7 +313,7 @@ Partial Public Class frmMain
             For Each f In d.GetFiles("*.txt")
                 mobile = IO.Path.GetFileNameWithoutExtension(f.Name).Split("_")(0)
                 sr = New IO.StreamReader(f.FullName)
-                req = Trim(sr.ReadToEnd)
+                req = sr.ReadToEnd.Trim
                 sr.Close()
                 If GroupMapData.ContainsKey(req) Then
                     If ThruInternet = True Then
@@ -363,13 +363,17 @@ Partial Public Class frmMain
                 lhWndP = GetWindow(lhWndP, GW_HWNDNEXT)
             Loop
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Refresh")
+            MsgBox("ODIN window " & Title & " can't be reached: " & ex.Message, MsgBoxStyle.OkOnly, "Refresh")
         End Try
     End Sub
 
     Private Sub cmdstartodin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdstartodin.Click
         If IsNumeric(txtdelay.Text) = False Then
             MsgBox("Please Enter Script Refresh Rate In Seconds", MsgBoxStyle.OkOnly, "Start Extract")
+            Exit Sub
+        End If
+        If chkListbox.CheckedItems.Count = 0 Then
+            MsgBox("Please Refresh and Select an ODIN WatchList", MsgBoxStyle.OkOnly, "Start Extract")
             Exit Sub
         End If
         Application.CommonAppDataRegistry.SetValue("Delay", txtdelay.Text)

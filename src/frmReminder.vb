@@ -16,6 +16,10 @@ Public Class frmReminder
 
         da.Fill(dt)
 
+        ' The grid is read-only. Without a new-row slot, Mono's DataGrid can take the focus
+        ' while the list is empty.
+        dt.DefaultView.AllowNew = False
+
         dgreminder.DataSource = dt
 
         lblcount.Text = dt.Rows.Count & " Records"

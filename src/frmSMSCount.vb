@@ -12,6 +12,9 @@ Public Class frmSMSCount
         Dim dt As New DataTable
         da = New OleDb.OleDbDataAdapter("select * from smscount order by entrydate", con)
         da.Fill(dt)
+        ' Read-only grid: without a new-row slot, Mono's DataGrid can take the focus while the
+        ' list is empty.
+        dt.DefaultView.AllowNew = False
         dgcount.DataSource = dt
         lblcount.Text = dt.Rows.Count & " Records"
     End Sub

@@ -1,9 +1,8 @@
-Imports System.Data.OleDb
 Public Class frmTips
     Public Sub FillGroup()
         chkgroup.Items.Clear()
 
-        com = New OleDbCommand("select * from FixedGroup order by groupname", con)
+        com = New OleDb.OleDbCommand("select * from FixedGroup order by groupname", con)
         dr = com.ExecuteReader
         While dr.Read
             ' Names from FixedGroup and VariableGroup go into one list, as on Quick SMS.
@@ -11,7 +10,7 @@ Public Class frmTips
         End While
         dr.Close()
 
-        com = New OleDbCommand("select * from VariableGroup order by groupname", con)
+        com = New OleDb.OleDbCommand("select * from VariableGroup order by groupname", con)
         dr = com.ExecuteReader
         While dr.Read
             chkgroup.Items.Add(dr.Item("groupname"))

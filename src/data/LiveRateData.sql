@@ -9,7 +9,7 @@ CREATE TABLE variablegroup (groupname TEXT, timedifference TEXT, active BOOLEAN,
 CREATE TABLE settings (smsthruinternet BOOLEAN, interneturl TEXT, mobileformat TEXT, mobperrequest INTEGER, threadcount INTEGER, response TEXT);
 CREATE TABLE voicesetting (sendtype TEXT, folderpath TEXT, sendbirthann BOOLEAN, sendtime TEXT);
 CREATE TABLE notificationsetting (createmessage TEXT, welcomemessage TEXT, expiremessage TEXT, paymentmessage TEXT, birthdaymessage TEXT, anniversarymessage TEXT, daysorcredit INTEGER, numoftime INTEGER, createaudio TEXT, welcomeaudio TEXT, expireaudio TEXT, paymentaudio TEXT, birthdayaudio TEXT, anniversaryaudio TEXT);
-CREATE TABLE AutoReplySettings (ActiveValidDays BOOLEAN, ActiveSMSCredit BOOLEAN, ValidDays INTEGER, SMSCredit INTEGER, WelcomeMsgDate TEXT, WelcomeMsgCredit TEXT, ValidityExpMsg TEXT, CreditExpMsg TEXT, welcomeaudio TEXT, validityaudio TEXT, creditaudio TEXT);
+CREATE TABLE AutoReplySettings (ActiveValidDays BOOLEAN, ActiveSMSCredit BOOLEAN, ValidDays INTEGER DEFAULT 0, SMSCredit INTEGER DEFAULT 0, WelcomeMsgDate TEXT, WelcomeMsgCredit TEXT, ValidityExpMsg TEXT, CreditExpMsg TEXT, welcomeaudio TEXT, validityaudio TEXT, creditaudio TEXT);
 CREATE TABLE smscount (entrydate TEXT, counter INTEGER);
 CREATE TABLE ReminderEntry (clientphone TEXT, todaydate TEXT, send TEXT, messagetype TEXT);
 CREATE TABLE scriptinfo (scriptname TEXT, lasttrade REAL, change REAL, lasttradetime TEXT, openprice REAL, dayhigh REAL, daylow REAL, prevclose REAL, volume REAL);

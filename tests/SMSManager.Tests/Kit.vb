@@ -35,6 +35,9 @@ Module Kit
         Connect()
         If Directory.Exists(Queue) Then Directory.Delete(Queue, True)
         Directory.CreateDirectory(Queue)
+        ' Load spells the received folder C:\brasatix: the link the README's start command makes.
+        If Directory.Exists("C:/brasatix") AndAlso (File.GetAttributes("C:/brasatix") And FileAttributes.ReparsePoint) = 0 Then Directory.Delete("C:/brasatix", True)
+        System.Diagnostics.Process.Start("ln", "-sfn Brasatix C:/brasatix").WaitForExit()
         FilePath = "C:\Brasatix\Sms\Queue\PendingMessages\"
         Application.CommonAppDataRegistry.SetValue("Odin", "Diet")
         isRegisteredUser = False
