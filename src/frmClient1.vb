@@ -266,7 +266,7 @@ Public Class frmClient1
         Dim st, et As Date
         st = CDate(txtstart.Text)
         et = CDate(txtend.Text)
-        If (DateDiff(DateInterval.Day, st, Now)) >= 0 And (DateDiff(DateInterval.Day, Now, et)) >= 0 Then
+        If (DateDiff(DateInterval.Day, st, Now.Date)) >= 0 And (DateDiff(DateInterval.Day, Now.Date, et)) >= 0 Then
             chkactive.Checked = True
         Else
             chkactive.Checked = False
