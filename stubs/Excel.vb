@@ -33,32 +33,61 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
     Public Class Workbook
         Private ReadOnly path As String
-        Private ReadOnly book As NPOI.SS.UserModel.IWorkbook
+        Private book As NPOI.SS.UserModel.IWorkbook
+        Private readTime As Date
 
         Friend Sub New(ByVal Filename As String)
             path = Filename
-            ' The whole file is read and released at once, so Save can write it back in place.
-            Using fs As New System.IO.FileStream(Filename, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
+            Load()
+        End Sub
+
+        ''' <summary>
+        ''' The whole file is read and released at once, so Save can write it back in place and
+        ''' another program can keep changing it.
+        ''' </summary>
+        Private Sub Load()
+            Using fs As New System.IO.FileStream(path, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
                 book = NPOI.SS.UserModel.WorkbookFactory.Create(fs)
             End Using
+            readTime = System.IO.File.GetLastWriteTimeUtc(path)
         End Sub
+
+        ''' <summary>
+        ''' The workbook as its file holds it now: read again when the file was written since it
+        ''' was last read or saved, as Excel's cells show the current rates.
+        ''' </summary>
+        Private ReadOnly Property Current As NPOI.SS.UserModel.IWorkbook
+            Get
+                If System.IO.File.GetLastWriteTimeUtc(path) <> readTime Then
+                    Load()
+                End If
+                Return book
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' The sheet with that name in the workbook as its file holds it now.
+        ''' </summary>
+        Friend Function Sheet(ByVal name As String) As NPOI.SS.UserModel.ISheet
+            Sheet = Current.GetSheet(name)
+            If Sheet Is Nothing Then
+                Throw New ArgumentException("The workbook " & path & " has no sheet named """ & name & """.")
+            End If
+        End Function
 
         ''' <summary>
         ''' The sheet with that name, e.g. Worksheets("Sheet1").
         ''' </summary>
         Public ReadOnly Property Worksheets(ByVal Index As Object) As Worksheet
             Get
-                Dim sheet As NPOI.SS.UserModel.ISheet = book.GetSheet(CStr(Index))
-                If sheet Is Nothing Then
-                    Throw New ArgumentException("The workbook " & path & " has no sheet named """ & CStr(Index) & """.")
-                End If
-                Return New Worksheet(sheet)
+                Sheet(CStr(Index))
+                Return New Worksheet(Me, CStr(Index))
             End Get
         End Property
 
         Public ReadOnly Property ActiveSheet As Worksheet
             Get
-                Return New Worksheet(book.GetSheetAt(book.ActiveSheetIndex))
+                Return New Worksheet(Me, Current.GetSheetName(Current.ActiveSheetIndex))
             End Get
         End Property
 
@@ -69,6 +98,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
             Using fs As New System.IO.FileStream(path, System.IO.FileMode.Create, System.IO.FileAccess.Write)
                 book.Write(fs)
             End Using
+            readTime = System.IO.File.GetLastWriteTimeUtc(path)
         End Sub
 
         ''' <summary>
@@ -83,12 +113,24 @@ Namespace Global.Microsoft.Office.Interop.Excel
         End Sub
     End Class
 
+    ''' <summary>
+    ''' A sheet found again by its name at each read or write, so a reread workbook gives its new
+    ''' cells.
+    ''' </summary>
     Public Class Worksheet
-        Private ReadOnly sheet As NPOI.SS.UserModel.ISheet
+        Private ReadOnly book As Workbook
+        Private ReadOnly name As String
 
-        Friend Sub New(ByVal sheet As NPOI.SS.UserModel.ISheet)
-            Me.sheet = sheet
+        Friend Sub New(ByVal book As Workbook, ByVal name As String)
+            Me.book = book
+            Me.name = name
         End Sub
+
+        Friend ReadOnly Property Sheet As NPOI.SS.UserModel.ISheet
+            Get
+                Return book.Sheet(name)
+            End Get
+        End Property
 
         ''' <summary>
         ''' One cell ("B3") or the block between two corner cells ("B3", "D7").
@@ -98,7 +140,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
                 If Cell2 Is Nothing Then
                     Cell2 = Cell1
                 End If
-                Return New Range(sheet, New NPOI.SS.Util.CellReference(CStr(Cell1).ToUpper), New NPOI.SS.Util.CellReference(CStr(Cell2).ToUpper))
+                Return New Range(Me, New NPOI.SS.Util.CellReference(CStr(Cell1).ToUpper), New NPOI.SS.Util.CellReference(CStr(Cell2).ToUpper))
             End Get
         End Property
 
@@ -107,11 +149,11 @@ Namespace Global.Microsoft.Office.Interop.Excel
     End Class
 
     Public Class Range
-        Private ReadOnly sheet As NPOI.SS.UserModel.ISheet
+        Private ReadOnly worksheet As Worksheet
         Private ReadOnly firstRow, firstCol, lastRow, lastCol As Integer
 
-        Friend Sub New(ByVal sheet As NPOI.SS.UserModel.ISheet, ByVal cell1 As NPOI.SS.Util.CellReference, ByVal cell2 As NPOI.SS.Util.CellReference)
-            Me.sheet = sheet
+        Friend Sub New(ByVal worksheet As Worksheet, ByVal cell1 As NPOI.SS.Util.CellReference, ByVal cell2 As NPOI.SS.Util.CellReference)
+            Me.worksheet = worksheet
             firstRow = Math.Min(cell1.Row, cell2.Row)
             lastRow = Math.Max(cell1.Row, cell2.Row)
             firstCol = Math.Min(cell1.Col, cell2.Col)
@@ -126,19 +168,21 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' </summary>
         Public Property Value As Object
             Get
+                Dim sheet As NPOI.SS.UserModel.ISheet = worksheet.Sheet
                 If firstRow = lastRow AndAlso firstCol = lastCol Then
-                    Return CellValue(firstRow, firstCol)
+                    Return CellValue(sheet, firstRow, firstCol)
                 End If
                 Dim values As Object(,) = CType(Array.CreateInstance(GetType(Object),
                     New Integer() {lastRow - firstRow + 1, lastCol - firstCol + 1}, New Integer() {1, 1}), Object(,))
                 For r As Integer = firstRow To lastRow
                     For c As Integer = firstCol To lastCol
-                        values(r - firstRow + 1, c - firstCol + 1) = CellValue(r, c)
+                        values(r - firstRow + 1, c - firstCol + 1) = CellValue(sheet, r, c)
                     Next
                 Next
                 Return values
             End Get
             Set(ByVal value As Object)
+                Dim sheet As NPOI.SS.UserModel.ISheet = worksheet.Sheet
                 Dim text As String = CStr(value)
                 For r As Integer = firstRow To lastRow
                     Dim row As NPOI.SS.UserModel.IRow = sheet.GetRow(r)
@@ -163,7 +207,7 @@ Namespace Global.Microsoft.Office.Interop.Excel
         ''' <summary>
         ''' A formula cell gives its last calculated result; an error cell gives Nothing.
         ''' </summary>
-        Private Function CellValue(ByVal r As Integer, ByVal c As Integer) As Object
+        Private Function CellValue(ByVal sheet As NPOI.SS.UserModel.ISheet, ByVal r As Integer, ByVal c As Integer) As Object
             Dim row As NPOI.SS.UserModel.IRow = sheet.GetRow(r)
             If row Is Nothing Then
                 Return Nothing

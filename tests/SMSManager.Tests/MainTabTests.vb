@@ -38,13 +38,14 @@ Public Class MainTabTests
 
     ''' <summary>
     ''' A sheet "Rates" whose rows 1-2 hold two groups' rates (numbers and texts such as 12.50 and
-    ''' 3.00) and whose row 3 holds texts the decimal tidying works on; row 4 is empty.
+    ''' 3.00) and whose row 3 holds texts the decimal tidying works on; row 4 is empty. Written
+    ''' again with another gold rate, it stands for the rates' program updating the file.
     ''' </summary>
-    Private Function Workbook() As String
+    Private Function Workbook(Optional ByVal gold As Double = 12.5) As String
         Dim file As String = Path.Combine(Path.GetTempPath, "MainTabTests.xls")
         Dim book As New NPOI.HSSF.UserModel.HSSFWorkbook
         Dim sheet = book.CreateSheet("Rates")
-        Dim rows = {New Object() {"GOLD ", 12.5, "/", "3.00"},
+        Dim rows = {New Object() {"GOLD ", gold, "/", "3.00"},
                     New Object() {"SILVER", "12.50", "/", 3.0},
                     New Object() {"A", "2.00/4.00", Nothing, "1.10+0.50"}}
         For r As Integer = 0 To rows.Length - 1
@@ -178,6 +179,9 @@ Public Class MainTabTests
         Assert.Equal(Mes(1), GroupMapData("Gold"))
         Assert.Matches("^Rates \d\d:\d\d\r\nSILVER12\.5/3\r\nDemo Traders\r\n$", f.rtfmessage2.Text)
         Assert.Equal("", f.rtfmessage3.Text)
+        Workbook(31300.75)
+        Click(f, "Timer1_Elapsed")
+        Assert.Matches("^Rates \d\d:\d\d\r\nGOLD31300\.75/3\r\nSILVER12\.5/3\r\nDemo Traders\r\n$", f.rtfmessage1.Text)
 
         Click(f, "mnuexit_Click")
         Assert.Equal("Please Stop Extract First and then Exit From Aplication", Messages.Last)
