@@ -364,7 +364,9 @@ Public Class MainTabTests
 
     ''' <summary>
     ''' Through the gateway, ThreadCount workers share the group in batches of MobileRequest numbers:
-    ''' every member once, no batch larger than MobileRequest.
+    ''' every member once, no batch larger than MobileRequest. A variable group's workers share its
+    ''' LastTime, and the first to end its pass closes the slot for the others, so its server runs
+    ''' one worker.
     ''' </summary>
     <Fact>
     Sub GatewayServersSendEachMemberOnceInMobileRequestBatches()
@@ -375,9 +377,10 @@ Public Class MainTabTests
         Member("9006", "Silver")
         Exec("insert into fixedgroup values ('Gold',1,True)")
         Exec("insert into variablegroup values ('Silver','00:00:01',True,?)", CStr(Now.AddDays(-1)))
-        Using g As New Gateway("International", 2, 3)
-            Server(f, 9, "Gold", "GOLD 12.5")
+        Using g As New Gateway("International", 2, 1)
             Server(f, 10, "Silver", "SILVER 3")
+            ThreadCount = 3
+            Server(f, 9, "Gold", "GOLD 12.5")
             WaitFor(Function() g.Sent.Sum(Function(s) s.Numbers.Split(","c).Length) >= 6)
             Dim sent = g.Sent
             Click(f, "cmdstopsend9_Click")
