@@ -45,6 +45,13 @@ Public Class ImportExportTests
                                    End If
                                Next
                            End Sub
+        ' Where a dialog's start folder is missing, Mono opens the one its user last saw
+        ' (~/.mono/mwf_config); pictures there, or a removed folder, hang it. So the handlers'
+        ' "C:\" is made here, and a dialog that names no folder starts there too.
+        Directory.CreateDirectory("C:\")
+        For Each d As FieldInfo In form.GetType.GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).Where(Function(x) GetType(FileDialog).IsAssignableFrom(x.FieldType))
+            CType(d.GetValue(form), FileDialog).InitialDirectory = Path.GetFullPath("C:\")
+        Next
         t.Start()
         Try
             Click(form, handler)
