@@ -31,12 +31,13 @@ Public Class GroupClass
         ' returns False and this throws.
         timediff = CInt(thread.Item(1))
         thread.Close()
+        con.Close()
     End Sub
 
     ''' <summary>
     ''' The file-route twin of SameScriptThread: inside the start to stop window every active member
-    ''' gets Mes(mytab) through GenerateSMS, then it waits timediff minutes, checking gflag(mytab) once
-    ''' a minute.
+    ''' gets Mes(mytab) through GenerateSMS, then it waits timediff minutes (at least one), checking
+    ''' gflag(mytab) once a minute.
     ''' </summary>
     Public Sub Generatesms()
         Dim mcon As New OleDbConnection(constr)
@@ -57,22 +58,24 @@ Public Class GroupClass
                     End While
                     mdr.Close()
                     globaltext += "Generated SMS for Group " & group & " at " & Now & vbNewLine
-                    For p = 1 To timediff
+                    For p = 1 To Math.Max(timediff, 1)
                         System.Threading.Thread.Sleep(60000)
-                        If gflag(mytab) = True Then Exit Sub
+                        If gflag(mytab) = True Then Exit While
                     Next
                 Else
                     System.Threading.Thread.Sleep(60000)
-                    If gflag(mytab) = True Then Exit Sub
+                    If gflag(mytab) = True Then Exit While
                 End If
             Catch ex As Exception
                 globaltext += "Error in Fixed Group " & group & " at " & Now & " " & ex.Message & vbNewLine
-                For p = 1 To timediff
+                If Not mdr Is Nothing Then mdr.Close()
+                For p = 1 To Math.Max(timediff, 1)
                     System.Threading.Thread.Sleep(60000)
-                    If gflag(mytab) = True Then Exit Sub
+                    If gflag(mytab) = True Then Exit While
                 Next
             End Try
         End While
+        mcon.Close()
     End Sub
 
 End Class

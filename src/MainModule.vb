@@ -189,10 +189,10 @@ Module MainModule
             dr1 = com1.ExecuteReader()
             If dr1.Read = True Then
                 Dim clientname As String = dr1("clientname")
-                ' DateDiff counts calendar-day boundaries, so the time in Now has no effect. An
-                ' end date 3 days ahead gives 4, and an end date of today gives 1. After the end
-                ' date the value goes to 0 and then below.
-                Dim rdiff As Integer = DateDiff(DateInterval.Day, Now, dr1("enddate")) + 1
+                ' DateDiff counts whole days from the start of today, so the time of day has no
+                ' effect. An end date 3 days ahead gives 4, and an end date of today gives 1. After
+                ' the end date the value goes to 0 and then below.
+                Dim rdiff As Integer = DateDiff(DateInterval.Day, Now.Date, dr1("enddate")) + 1
                 If rdiff <= Remain1 Then
                     ' This is the reminder interval, rounded to Integer. With Remain1=10 and
                     ' Notime1=5, c=2 and reminders fall on rdiff 10, 8, 6, 4 and 2. If the
@@ -231,7 +231,9 @@ Module MainModule
                             ' what the duplicate check above finds on later runs the same day.
                             com2 = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", con)
                             com2.Parameters.AddWithValue("@clientphone", filename)
-                            com2.ExecuteReader()
+                            com2.ExecuteNonQuery()
+                        Else
+                            dr2.Close()
                         End If
                     End If
                 End If
@@ -239,6 +241,7 @@ Module MainModule
             dr1.Close()
         Catch ex As Exception
             globaltext = globaltext & "Error in check expire " & Now() & ex.Message & ex.StackTrace & vbCrLf
+            If Not dr1 Is Nothing Then dr1.Close()
 
         End Try
     End Sub
@@ -331,7 +334,7 @@ Module MainModule
         If dr1.Read = True Then
             Dim clientname As String = dr1("clientname")
             Dim suffixphoneno As String
-            Dim rdiff As Integer = DateDiff(DateInterval.Day, Now, dr1("enddate")) + 1
+            Dim rdiff As Integer = DateDiff(DateInterval.Day, Now.Date, dr1("enddate")) + 1
             If rdiff <= Remain1 Then
                 Dim c As Integer = Remain1 / Notime1
                 If rdiff Mod c = 0 Then
@@ -379,7 +382,9 @@ Module MainModule
                         MakeWebRequest(suffixphoneno, "Account Expire Message Sent To " & clientname)
                         com2 = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", con)
                         com2.Parameters.AddWithValue("@clientphone", filename)
-                        com2.ExecuteReader()
+                        com2.ExecuteNonQuery()
+                    Else
+                        dr2.Close()
                     End If
 
                 End If
@@ -467,6 +472,8 @@ Module MainModule
             com2.Parameters.AddWithValue("@clientphone", dr4("mobileno").ToString)
             dr2 = com2.ExecuteReader
             If dr2.HasRows = False Then
+                ' Closed before the expiry check below reuses dr2.
+                dr2.Close()
                 com = New OleDb.OleDbCommand("select * from notificationsetting ", con)
                 dr = com.ExecuteReader
                 Dim voicemessage As String
@@ -506,7 +513,7 @@ Module MainModule
                 End If
                 com = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Activation') ", con)
                 com.Parameters.AddWithValue("@clientphone", adm)
-                com.ExecuteReader()
+                com.ExecuteNonQuery()
             End If
             dr2.Close()
 c:

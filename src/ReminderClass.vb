@@ -41,6 +41,7 @@ Public Class ReminderClass
             t = dr4.Item("sendtime")
         End If
         dr4.Close()
+        ReminderCon.Close()
 
     End Sub
     ''' <summary>
@@ -151,7 +152,7 @@ Public Class ReminderClass
                             ' return, so a send that failed at the gateway is not retried today.
                             cmdentry1 = New OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Birthday') ", ReminderCon)
                             cmdentry1.Parameters.AddWithValue("@clientphone", mobile)
-                            cmdentry1.ExecuteReader()
+                            cmdentry1.ExecuteNonQuery()
 
                         End If
                         dr3.Close()
@@ -231,7 +232,7 @@ Public Class ReminderClass
 
                             cmdentry1 = New OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Anniversary') ", ReminderCon)
                             cmdentry1.Parameters.AddWithValue("@clientphone", mobile)
-                            cmdentry1.ExecuteReader()
+                            cmdentry1.ExecuteNonQuery()
                         End If
                         dr3.Close()
 
@@ -243,16 +244,17 @@ Public Class ReminderClass
                 ' Waits 60 seconds between passes, checking gReminder every second.
                 For i = 1 To 60
                     Threading.Thread.Sleep(1000)
-                    If gReminder = True Then Exit Sub
+                    If gReminder = True Then Exit While
                 Next
             Else
                 For i = 1 To 60
                     Threading.Thread.Sleep(1000)
-                    If gReminder = True Then Exit Sub
+                    If gReminder = True Then Exit While
                 Next
             End If
 
         End While
+        ReminderCon.Close()
     End Sub
 
     ''' <summary>
@@ -268,7 +270,7 @@ Public Class ReminderClass
             Dim totremain As Integer
             ' Counts enddate itself, so an end date reached later today gives 1. After expiry the
             ' value goes to zero and below.
-            totremain = DateDiff(DateInterval.Day, Now, CDate(mdr1("enddate"))) + 1
+            totremain = DateDiff(DateInterval.Day, Now.Date, CDate(mdr1("enddate"))) + 1
 
 
             If (totremain <= Remain1) Then
@@ -297,7 +299,7 @@ Public Class ReminderClass
                         ' counts as today's reminder.
                         mcom2 = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", mcon1)
                         mcom2.Parameters.AddWithValue("@clientphone", filename)
-                        mcom2.ExecuteReader()
+                        mcom2.ExecuteNonQuery()
                         Dim mobstr As String
                         If MobileFormat = "International" Then
                             mobstr = "91" + filename
@@ -307,6 +309,8 @@ Public Class ReminderClass
 
                         MakeWebRequest1(mobstr, msg)
                         sCounter += 1
+                    Else
+                        mdr2.Close()
                     End If
 
 

@@ -103,12 +103,12 @@ Public Class SameScriptThread
 
                         count = count + 1
                         ' count includes every row read, so a batch goes out each MobileRequest
-                        ' rows. MakeWebRequest1 skips an empty list.
-                        If count >= MobileRequest Then
+                        ' rows, and count / MobileRequest is the batch number that picks the
+                        ' worker. MakeWebRequest1 skips an empty list.
+                        If count Mod MobileRequest = 0 Then
                             msg = Mes(mytab)
                             MakeWebRequest1(mobilestr, msg)
 
-                            count = 0
                             mobilestr = ""
                         End If
                     End While
@@ -126,12 +126,12 @@ Public Class SameScriptThread
 
                     globaltext += "Generated SMS for Group " & group & " at " & Now & vbNewLine
                     ' Waits mydelay minutes before repeating, checking gflag(mytab) once a minute.
-                    ' With mydelay 0 or less there is no wait.
-                    For p = 1 To mydelay
+                    ' With mydelay 0 or less it waits one minute.
+                    For p = 1 To Math.Max(mydelay, 1)
                         System.Threading.Thread.Sleep(60000)
 
                         If gflag(mytab) = True Then
-                            Exit Sub
+                            Exit While
                         End If
 
                     Next
@@ -139,23 +139,26 @@ Public Class SameScriptThread
                     System.Threading.Thread.Sleep(60000) 'wait 1 min when time is not match for sending sms
 
                     If gflag(mytab) = True Then
-                        Exit Sub
+                        Exit While
                     End If
                 End If
             Catch ex As Exception
                 ' Any error is logged and followed by the same delay, and the loop then starts
                 ' again.
                 globaltext += "Error in Fixed Group " & group & " at " & Now & " " & ex.Message & vbNewLine
-                For p = 1 To mydelay
+                If Not groupdr Is Nothing Then groupdr.Close()
+                For p = 1 To Math.Max(mydelay, 1)
                     System.Threading.Thread.Sleep(60000)
 
                     If gflag(mytab) = True Then
-                        Exit Sub
+                        Exit While
                     End If
 
                 Next
             End Try
         End While
+        mcon2.Close()
+        mcon1.Close()
     End Sub
 
     ''' <summary>
@@ -168,7 +171,7 @@ Public Class SameScriptThread
 
         If mdr1.Read = True Then
             Dim totremain As Integer
-            totremain = DateDiff(DateInterval.Day, Now, CDate(mdr1("enddate"))) + 1
+            totremain = DateDiff(DateInterval.Day, Now.Date, CDate(mdr1("enddate"))) + 1
 
 
             If (totremain <= Remain1) Then
@@ -190,7 +193,7 @@ Public Class SameScriptThread
 
                         mcom2 = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", mcon1)
                         mcom2.Parameters.AddWithValue("@clientphone", filename)
-                        mcom2.ExecuteReader()
+                        mcom2.ExecuteNonQuery()
                         Dim mobstr As String
                         If MobileFormat = "International" Then
                             mobstr = "91" + filename
@@ -200,6 +203,8 @@ Public Class SameScriptThread
 
                         MakeWebRequest1(mobstr, msg)
                         sCounter += 1
+                    Else
+                        mdr2.Close()
                     End If
 
 

@@ -83,6 +83,7 @@ Public Class VarSameScriptThread
                     Dim SmsDate As DateTime
                     SmsDate = mdr.GetDateTime(0)
                     st = SmsDate.ToString()
+                    mdr.Close()
                     resul = DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Convert.ToDateTime(st))
                     If resul < 0 Then
                         res1 = DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Now)
@@ -90,7 +91,6 @@ Public Class VarSameScriptThread
                             Exit For
                         End If
                     End If
-                    mdr.Close()
                 Next
                 ' j stays at or below UBound(t) only when Exit For found a due slot.
                 If j <= UBound(t) Then
@@ -143,12 +143,12 @@ Public Class VarSameScriptThread
                                 mobilestr = ""
                             End If
                             count = count + 1
-                            ' At most MobileRequest rows go into one request. An empty mobilestr
-                            ' sends nothing, as MakeWebRequest1 skips it.
-                            If count >= MobileRequest Then
+                            ' At most MobileRequest rows go into one request, and count /
+                            ' MobileRequest is the batch number that picks the worker. An empty
+                            ' mobilestr sends nothing, as MakeWebRequest1 skips it.
+                            If count Mod MobileRequest = 0 Then
                                 msg = Mes(mytab)
                                 MakeWebRequest1(mobilestr, msg)
-                                count = 0
                                 mobilestr = ""
                             End If
                         End While
@@ -191,6 +191,8 @@ Public Class VarSameScriptThread
             End Try
 
         End While
+        mcon.Close()
+        mcon1.Close()
 
     End Sub
 
@@ -206,7 +208,7 @@ Public Class VarSameScriptThread
         mdr1 = mcom1.ExecuteReader()
         If mdr1.Read() = True Then
 
-            remday = DateDiff(DateInterval.Day, Now, CDate(mdr1.Item("enddate"))) + 1
+            remday = DateDiff(DateInterval.Day, Now.Date, CDate(mdr1.Item("enddate"))) + 1
             If remday <= Remain1 Then
                 ' Rounded to Integer; e.g. Remain1 10 and Notime1 2 give 5, so reminders fall at
                 ' remday 10, 5, 0, -5 and so on. It must come out at least 1, or Mod throws.
@@ -225,7 +227,7 @@ Public Class VarSameScriptThread
                         ' as today's reminder. Values must follow ReminderEntry's column order.
                         mcom2 = New OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", mcon1)
                         mcom2.Parameters.AddWithValue("@clientphone", filename)
-                        mcom2.ExecuteReader()
+                        mcom2.ExecuteNonQuery()
                         If MobileFormat = "International" Then
                             mstr = "91" & filename
                         Else
@@ -233,6 +235,8 @@ Public Class VarSameScriptThread
                         End If
                         MakeWebRequest1(mstr, mymessage)
                         sCounter += 1
+                    Else
+                        mdr2.Close()
                     End If
                 End If
             End If

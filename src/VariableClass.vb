@@ -34,6 +34,7 @@ Public Class VariableClass
         ' "09:30,13:00" gives two.
         t = timediff.Split(",")
         mdr.Close()
+        mcon.Close()
     End Sub
 
 
@@ -84,6 +85,7 @@ Public Class VariableClass
             Threading.Thread.Sleep(60000)
             If gflag(mytab) = True Then Exit While
         End While
+        mcon.Close()
     End Sub
 
 End Class

@@ -38,19 +38,26 @@ Public Class MainModuleTests
         Assert.Equal("9001", Scalar("select mobileno from groupclient where active=True and groupname='open'"))
     End Sub
 
+    ''' <summary>
+    ''' Days are counted from the start of today, the end date included: every second day from
+    ''' 10 left, whatever the time of day, so an end 3 days ahead (4 left) is a reminder day and
+    ''' one 2 days ahead is not.
+    ''' </summary>
     <Fact>
     Sub CheckExpireSendsTheReminderAtMostOnceADay()
         Fresh()
-        Client("a", "9001", -5, 2)
+        Client("a", "9001", -5, 3)
+        Client("b", "9002", -5, 2)
         Expire1 = "Ends on <enddate>"
         Remain1 = 10
         Notime1 = 5
         SendTP = "Text"
         CheckExpire("9001")
         CheckExpire("9001")
+        CheckExpire("9002")
         Dim q = Queued()
         Assert.Equal(2, q.Count)
-        Assert.StartsWith("Ends on " & Today(2), q("9001.txt"))
+        Assert.StartsWith("Ends on " & Today(3), q("9001.txt"))
         Assert.StartsWith("Account Expire Message Sent To a", q("9000000000.txt"))
         Assert.Equal(1, Scalar("select count(*) from ReminderEntry where clientphone='9001' and messagetype='Reminder'"))
     End Sub

@@ -393,6 +393,43 @@ Public Class MainTabTests
         Done(f)
     End Sub
 
+    Private Sub Run(ByVal worker As Threading.ThreadStart)
+        Dim t As New Threading.Thread(worker) With {.IsBackground = True}
+        t.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Batch n of a group's members goes to gateway worker n Mod ThreadCount, so worker 1 of 2
+    ''' sends each group's second member, one number to a request. A fixed group's server with no
+    ''' minutes between passes that keeps failing still waits a minute between tries.
+    ''' </summary>
+    <Fact>
+    Sub EachGatewayWorkerSendsItsOwnBatchesAndAFailingServerWaits()
+        Dim f As frmMain = Main()
+        Member("9001", "Gold")
+        Member("9002", "Gold")
+        Member("9003", "Silver")
+        Member("9004", "Silver")
+        Exec("insert into variablegroup values ('Silver','00:00:01',True,?)", CStr(Now.AddDays(-1)))
+        Using g As New Gateway("National", 1, 2)
+            Mes(5) = "GOLD"
+            Mes(6) = "SILVER"
+            For tab As Integer = 5 To 7
+                gflag(tab) = False
+            Next
+            Run(AddressOf New SameScriptThread("Gold", 2, 1, 1, "00:00", "23:59:59", 5).Generatesms)
+            Run(AddressOf New VarSameScriptThread("Silver", 2, 1, "00:00:01", "00:00", "23:59:59", 6).Generatesms)
+            Run(AddressOf New SameScriptThread("Zero", 2, 0, 0, "soon", "23:59:59", 7).Generatesms)
+            WaitFor(Function() g.Sent.Count >= 2)
+            For tab As Integer = 5 To 7
+                gflag(tab) = True
+            Next
+            Assert.Equal({"9002 GOLD", "9004 SILVER"}, g.Sent.Select(Function(s) s.Numbers & " " & s.Text.Split(" "c)(0)).OrderBy(Function(s) s))
+            Assert.Equal(2, globaltext.Split({"Error in Fixed Group Zero"}, StringSplitOptions.None).Length)
+        End Using
+        Done(f)
+    End Sub
+
     ''' <summary>
     ''' A member whose subscription ends soon gets the expiry reminder with the first message of the
     ''' day, and not again from a second Send SMS or from a sending server.
@@ -400,7 +437,7 @@ Public Class MainTabTests
     <Fact>
     Sub ExpiryReminderGoesOutAtMostOnceADay()
         Dim f As frmMain = Main()
-        Member("9001", "Gold", 2)
+        Member("9001", "Gold", 3)
         Exec("insert into fixedgroup values ('Gold',1,True)")
         Using g As New Gateway("National", 1, 1)
             Expire1 = "Ends on <enddate>"
@@ -415,7 +452,7 @@ Public Class MainTabTests
             Click(f, "cmdstopsend11_Click")
             Dim sent = g.Sent
             Assert.Equal(3, sent.Where(Function(s) s.Numbers = "9001" And s.Text.StartsWith("GOLD 12.5")).Count)
-            Assert.Equal({("9001", "Ends on " & Today(2) & " Powered by www.brasatix.net")}, sent.Where(Function(s) s.Text.StartsWith("Ends on")))
+            Assert.Equal({("9001", "Ends on " & Today(3) & " Powered by www.brasatix.net")}, sent.Where(Function(s) s.Text.StartsWith("Ends on")))
             Assert.Single(sent, Function(s) s.Text.StartsWith("Account Expire Message Sent To c9001"))
         End Using
         Done(f)

@@ -433,7 +433,7 @@ Public Class MenuFormTests
         Assert.Equal("9888", f.txtmobileno.Text)
         f.Dispose()
         Client("a", "9001", "")
-        Exec("update clientmaster set enddate=?", Today(2))
+        Exec("update clientmaster set enddate=?", Today(3))
         Expire1 = "Ends"
         Remain1 = 10
         Notime1 = 5
