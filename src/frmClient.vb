@@ -152,7 +152,8 @@ Public Class frmClient
     Private Sub dgclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgclient.Click
         ' Save is enabled only while adding or editing, so the grid fills the fields only when no
         ' edit is in progress.
-        If cmdsave.Enabled = False Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If cmdsave.Enabled = False AndAlso dgclient.CurrentRowIndex >= 0 AndAlso dgclient.CurrentRowIndex < CType(dgclient.DataSource, DataTable).Rows.Count Then
             pos = dgclient.CurrentRowIndex
             ' Column positions follow the clientmaster column order used by the insert in
             ' cmdsave_Click.
@@ -182,7 +183,7 @@ Public Class frmClient
             com = New OleDb.OleDbCommand("delete from clientmaster where clientname=? and mobileno=?  ", con)
             com.Parameters.AddWithValue("@clientname", txtcliname.Text)
             com.Parameters.AddWithValue("@mobileno", txtmobileno.Text)
-            com.ExecuteReader()
+            com.ExecuteNonQuery()
             MsgBox("Record Deleted", MsgBoxStyle.OkOnly, "Delete Record")
             ClearText()
             ShowGrid()
@@ -274,6 +275,9 @@ Public Class frmClient
                     If chkactive.Checked Then
                         SendActivationSMS(chkactive.Checked, cmbclitype.Text, txtmobileno.Text, txtstart.Text, txtend.Text, txtsmscredit.Text)
                     End If
+                Else
+                    ' A duplicate is not saved, and the existing subscriber's groups stay.
+                    Exit Sub
                 End If
             Else
                 ' The row is found by the mobile number captured when Edit was pressed, so a
@@ -298,9 +302,11 @@ Public Class frmClient
             End If
 
             ' The Selected Groups list is the complete membership. All group rows for this name
-            ' are removed, then one row is written per listed group.
-            com = New OleDb.OleDbCommand("delete from groupclient where clientname=? ", con)
+            ' and number (the number before an edit) are removed, then one row is written per
+            ' listed group.
+            com = New OleDb.OleDbCommand("delete from groupclient where clientname=? and mobileno=? ", con)
             com.Parameters.AddWithValue("@clientname", txtcliname.Text)
+            com.Parameters.AddWithValue("@mobileno", If(context = "Edit", If(oldmobile, ""), txtmobileno.Text))
             com.ExecuteNonQuery()
             n = lstto.Items.Count()
             For i = 0 To n - 1
@@ -508,9 +514,11 @@ Public Class frmClient
         str = OpenFileDialog1.FileName
         filename = str
         If str <> "" Then
+            Dim app As Microsoft.Office.Interop.Excel.Application
+            Dim book As Microsoft.Office.Interop.Excel.Workbook
             Try
-                Dim app As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
-                Dim book As Microsoft.Office.Interop.Excel.Workbook = app.Workbooks.Open(filename, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing)
+                app = New Microsoft.Office.Interop.Excel.Application
+                book = app.Workbooks.Open(filename, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing, Type.Missing)
                 Dim sheet As Microsoft.Office.Interop.Excel.Worksheet
                 ' The workbook must contain a sheet named "Sheet1".
                 sheet = CType(book.Worksheets("Sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
@@ -532,9 +540,13 @@ Public Class frmClient
                     com = New OleDb.OleDbCommand("select * from clientmaster where mobileno=? ", con)
                     com.Parameters.AddWithValue("@mobileno", If(exceldata(3), ""))
                     dr = com.ExecuteReader()
-                    If (dr.Read) Then
-                        ' The update also needs the name in column A to equal the stored name.
-                        ' Otherwise no row changes.
+                    Dim found As Boolean = dr.Read
+                    ' The row found keeps its stored name, which may differ from column A.
+                    Dim storedname As Object = If(found, dr("clientname"), "")
+                    Dim wasactive As Boolean = found AndAlso dr("active")
+                    ' Closed before the update, insert and notices run on the same connection.
+                    dr.Close()
+                    If (found) Then
                         com1 = New OleDb.OleDbCommand("update clientmaster set city=?,mobileno=?,clienttype=?,startdate=?,enddate=?,smscredit=" & Val(exceldata(7)) & ",active=" & CBool(exceldata(8)) & ",remarks=? where clientname=? and mobileno=? ", con)
                         com1.Parameters.AddWithValue("@city", If(exceldata(2), ""))
                         com1.Parameters.AddWithValue("@mobileno", If(exceldata(3), ""))
@@ -542,12 +554,12 @@ Public Class frmClient
                         com1.Parameters.AddWithValue("@startdate", If(exceldata(5), ""))
                         com1.Parameters.AddWithValue("@enddate", If(exceldata(6), ""))
                         com1.Parameters.AddWithValue("@remarks", If(exceldata(9), ""))
-                        com1.Parameters.AddWithValue("@clientname", If(exceldata(1), ""))
-                        com1.Parameters.AddWithValue("@oldmobile", dr("mobileno"))
+                        com1.Parameters.AddWithValue("@clientname", storedname)
+                        com1.Parameters.AddWithValue("@oldmobile", If(exceldata(3), ""))
                         com1.ExecuteNonQuery()
                         ' A welcome message goes out only when the stored row was inactive and
                         ' column H is true.
-                        If dr("active") = False And exceldata(8) = True Then
+                        If wasactive = False And exceldata(8) = True Then
                             SendActivationSMS(exceldata(8), exceldata(4), exceldata(3), exceldata(5), exceldata(6), exceldata(7))
                         End If
                     Else
@@ -567,7 +579,6 @@ Public Class frmClient
                             SendActivationSMS(exceldata(8), exceldata(4), exceldata(3), exceldata(5), exceldata(6), exceldata(7))
                         End If
                     End If
-                    dr.Close()
 
 
                     ' A group row is added for every imported line, new or existing subscriber,
@@ -587,6 +598,9 @@ Public Class frmClient
                 ShowGrid()
             Catch ex As Exception
                 MsgBox(ex.ToString & vbNewLine & ex.Message)
+                ' The rows before the error stay saved; the workbook and Excel are let go.
+                If Not book Is Nothing Then book.Close(Type.Missing, Type.Missing, Type.Missing)
+                If Not app Is Nothing Then app.Quit()
             End Try
         End If
 

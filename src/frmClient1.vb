@@ -140,7 +140,8 @@ Public Class frmClient1
     ''' order matching these fields.
     ''' </summary>
     Private Sub dgclient_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgclient.Click
-        If Not cmdsave.Enabled AndAlso dgclient.CurrentRowIndex >= 0 Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If Not cmdsave.Enabled AndAlso dgclient.CurrentRowIndex >= 0 AndAlso dgclient.CurrentRowIndex < CType(dgclient.DataSource, DataTable).Rows.Count Then
             pos = dgclient.CurrentRowIndex
             txtcliname.Text = dgclient.Item(pos, 0)
             txtaddress.Text = dgclient.Item(pos, 1).ToString
@@ -163,7 +164,7 @@ Public Class frmClient1
         Try
             com = New OleDb.OleDbCommand("delete from clientmaster where clientname=? and mobileno=?  ", con)
             AddParams(com, txtcliname.Text, txtmobileno.Text)
-            com.ExecuteReader()
+            com.ExecuteNonQuery()
             MsgBox("Record Deleted", , "Delete Record")
             ClearText()
             ShowGrid()
@@ -409,16 +410,22 @@ Public Class frmClient1
                     ' An existing client is found by the sheet's mobile number alone.
                     AddParams(com, pos(4))
                     dr = com.ExecuteReader
-                    If dr.Read Then
+                    Dim found As Boolean = dr.Read
+                    ' The row found keeps its stored name, which may differ from column A.
+                    Dim storedname As Object = If(found, dr("clientname"), "")
+                    Dim wasactive As Boolean = found AndAlso dr("active")
+                    ' Closed before the update, insert and notices run on the same connection.
+                    dr.Close()
+                    If found Then
                         com1 = New OleDb.OleDbCommand("update clientmaster set address=?,city=?,mobileno=?,othermobilenos=?,clientmode=?,startdate=?,enddate=?,misscallcredit=?,birthdate=?,anniversary=?,payment=?,active=?,remarks=? where clientname=? and mobileno=? ", con)
                         ' The values follow this SET list, which puts active before remarks,
                         ' unlike the insert. Column N must hold something CBool accepts. Otherwise
                         ' the exception stops the import, and rows already processed stay written.
-                        AddParams(com1, pos(2), pos(3), pos(4), pos(5), pos(6), pos(7), pos(8), Val(pos(9)), pos(10), pos(11), pos(12), CBool(pos(14)), pos(13), pos(1), dr("mobileno"))
+                        AddParams(com1, pos(2), pos(3), pos(4), pos(5), pos(6), pos(7), pos(8), Val(pos(9)), pos(10), pos(11), pos(12), CBool(pos(14)), pos(13), storedname, pos(4))
                         com1.ExecuteNonQuery()
                         ' As in manual edits, the welcome notice is sent only on an
                         ' inactive-to-active change.
-                        If dr("active") = False And CBool(pos(14)) = True Then
+                        If wasactive = False And CBool(pos(14)) = True Then
                             SendActivationSMS(pos(14), pos(4), pos(7), pos(8))
                         End If
                     Else
@@ -430,7 +437,6 @@ Public Class frmClient1
                             SendActivationSMS(pos(14), pos(4), pos(7), pos(8))
                         End If
                     End If
-                    dr.Close()
                     k = k + 1
                 Loop
                 xlwrk.Close()
@@ -441,6 +447,9 @@ Public Class frmClient1
                 ShowGrid()
             Catch ex As Exception
                 MsgBox(ex.ToString & vbCrLf & ex.Message)
+                ' The rows before the error stay saved; the workbook and Excel are let go.
+                If Not xlwrk Is Nothing Then xlwrk.Close()
+                If Not xlapp Is Nothing Then xlapp.Quit()
             End Try
         End If
     End Sub
@@ -483,8 +492,9 @@ Public Class frmClient1
             queryvalues.Add("%" & cmbcity.Text & "%")
         End If
         If Not txtmobileno.Text = "" Then
-            ' The mobile box is matched against othermobilenos.
-            query = query & " and othermobilenos like ?"
+            ' The mobile box is matched against the client's number and othermobilenos.
+            query = query & " and (mobileno like ? or othermobilenos like ?)"
+            queryvalues.Add("%" & txtmobileno.Text & "%")
             queryvalues.Add("%" & txtmobileno.Text & "%")
         End If
         ' cmbclitype and cmbpayment are drop-down lists that ClearText sets to "Regular" and "No".

@@ -123,6 +123,13 @@ Public Class frmClient2Group
     Private Sub cmdsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsave.Click
         Try
             n = lstto.Items.Count
+            ' The client's rows for these dates are the set lstto was loaded from, so a group
+            ' removed from the list is removed from the table too.
+            com = New OleDbCommand("delete from groupclient where clientname=? and startdate=? and enddate=? ", con)
+            com.Parameters.AddWithValue("@clientname", cmbclient.Text)
+            com.Parameters.AddWithValue("@startdate", txtstart.Text)
+            com.Parameters.AddWithValue("@enddate", txtend.Text)
+            com.ExecuteNonQuery()
 
             For i = 0 To n - 1
                 group = lstto.Items.Item(i).ToString
@@ -158,7 +165,7 @@ Public Class frmClient2Group
             ' This removes every group row for the client whose start and end text match exactly,
             ' not just one group.
             com = New OleDbCommand("delete from groupclient where clientname='" & Replace(cmbclient.Text, "'", "''") & "' and startdate='" & Replace(txtstart.Text, "'", "''") & "' and enddate='" & Replace(txtend.Text, "'", "''") & "' ", con)
-            com.ExecuteReader()
+            com.ExecuteNonQuery()
             MsgBox("Record Deleted", MsgBoxStyle.OkOnly, "Delete Record")
             Call ClearText()
             Call ShowGrid()
@@ -212,11 +219,14 @@ Public Class frmClient2Group
     Private Sub dggroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dggroup.Click
         ' Rows are copied into the fields only while Save is disabled, so clicking the grid during
         ' Add or Edit leaves the typed values alone.
-        If cmdsave.Enabled = False Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If cmdsave.Enabled = False AndAlso dggroup.CurrentRowIndex >= 0 AndAlso dggroup.CurrentRowIndex < CType(dggroup.DataSource, DataTable).Rows.Count Then
             pos = dggroup.CurrentRowIndex
-
-            ' Setting the client text fires cmbclient_TextChanged, which fills the mobile number
-            ' and in turn narrows the grid.
+            ' The row's dates are taken first: setting the client text fires
+            ' cmbclient_TextChanged, which fills the mobile number and in turn narrows the grid.
+            ' Columns 3 and 4 follow the SELECT order (ClientName, MobileNo, GroupName, StartDate,
+            ' EndDate), so changing that query shifts these indexes.
+            Dim startdate As String = dggroup.Item(pos, 3), enddate As String = dggroup.Item(pos, 4)
             cmbclient.Text = (dggroup.Item(pos, 0))
 
 
@@ -224,11 +234,9 @@ Public Class frmClient2Group
             Try
 
                 ' txtstart is set before txtend because txtend_TextChanged reloads lstto only when
-                ' both dates are filled. Columns 3 and 4 follow the SELECT order (ClientName,
-                ' MobileNo, GroupName, StartDate, EndDate), so changing that query shifts these
-                ' indexes.
-                txtstart.Text = (dggroup.Item(pos, 3))
-                txtend.Text = (dggroup.Item(pos, 4))
+                ' both dates are filled.
+                txtstart.Text = startdate
+                txtend.Text = enddate
 
             Catch ex As Exception
 
@@ -242,10 +250,12 @@ Public Class frmClient2Group
             ' The reader is closed before cmbmobile.Text is set, since that fires
             ' cmbmobile_TextChanged, which runs another query on the same connection.
             dr = com.ExecuteReader
-            If dr.Read Then
-                cmbmobile.Text = dr.Item("mobileno")
-            End If
+            Dim found As Boolean = dr.Read
+            Dim mobile As String = If(found, dr.Item("mobileno"), "")
             dr.Close()
+            If found Then
+                cmbmobile.Text = mobile
+            End If
         End If
     End Sub
 

@@ -145,7 +145,8 @@ Public Class frmClientAutoReply
         ' A grid click only loads a row while Save is disabled, so it cannot overwrite fields
         ' being added or edited. Columns 0 to 8 follow the table's column order, the same order
         ' the insert uses.
-        If cmdsave.Enabled = False Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If cmdsave.Enabled = False AndAlso dgclient.CurrentRowIndex >= 0 AndAlso dgclient.CurrentRowIndex < CType(dgclient.DataSource, DataTable).Rows.Count Then
             pos = dgclient.CurrentRowIndex
             txtcliname.Text = dgclient.Item(pos, 0)
             cmbcity.Text = dgclient.Item(pos, 1)
@@ -167,7 +168,7 @@ Public Class frmClientAutoReply
             com = New OleDb.OleDbCommand("delete from clientmasterAutoReply where clientname=? and mobileno=?  ", con)
             com.Parameters.AddWithValue("?", txtcliname.Text)
             com.Parameters.AddWithValue("?", txtmobileno.Text)
-            com.ExecuteReader()
+            com.ExecuteNonQuery()
             MsgBox("Record Deleted", , "Delete Record")
             ClearText()
             ShowGrid()
@@ -458,10 +459,11 @@ Public Class frmClientAutoReply
         str = OpenFileDialog1.FileName
         filename = str
         If str <> "" Then
+            Dim xls As Excel.Application
+            Dim xlsbook As Excel.Workbook
             Try
                 Dim rw As Integer
-                Dim xls As New Excel.Application
-                Dim xlsbook As Excel.Workbook
+                xls = New Excel.Application
                 Dim xlssheet As Excel.Worksheet
                 xlsbook = xls.Workbooks.Open(filename)
                 ' The workbook must contain a sheet named "Sheet1".
@@ -482,9 +484,12 @@ Public Class frmClientAutoReply
                     com = New OleDb.OleDbCommand("select * from clientmasterAutoReply where mobileno=? ", con)
                     com.Parameters.AddWithValue("?", arr(3) & "")
                     dr = com.ExecuteReader()
-                    If dr.Read Then
-                        ' An existing row is updated only if its stored name also equals column A.
-                        ' If the name differs, nothing changes for that spreadsheet row.
+                    Dim found As Boolean = dr.Read
+                    ' The row found is keyed by its stored name, which may differ from column A.
+                    Dim storedname As Object = If(found, dr("clientname"), "")
+                    ' Closed before the update or insert runs on the same connection.
+                    dr.Close()
+                    If found Then
                         com1 = New OleDb.OleDbCommand("update clientmasterAutoReply set city=?,mobileno=?,clienttype=?,startdate=?,enddate=?,smscredit=" & Val(arr(7)) & ",active=?,remarks=? where clientname=? and mobileno=? ", con)
                         com1.Parameters.AddWithValue("?", arr(2) & "")
                         com1.Parameters.AddWithValue("?", arr(3) & "")
@@ -495,8 +500,8 @@ Public Class frmClientAutoReply
                         ' and ends the import at that row, and the rows before it stay saved.
                         com1.Parameters.AddWithValue("?", CBool(arr(8)))
                         com1.Parameters.AddWithValue("?", arr(9) & "")
-                        com1.Parameters.AddWithValue("?", arr(1) & "")
-                        com1.Parameters.AddWithValue("?", dr("mobileno"))
+                        com1.Parameters.AddWithValue("?", storedname)
+                        com1.Parameters.AddWithValue("?", arr(3) & "")
                         com1.ExecuteNonQuery()
                     Else
 
@@ -511,7 +516,6 @@ Public Class frmClientAutoReply
                         com1.Parameters.AddWithValue("?", arr(9) & "")
                         com1.ExecuteNonQuery()
                     End If
-                    dr.Close()
                     rw = rw + 1
                 End While
 
@@ -525,6 +529,9 @@ Public Class frmClientAutoReply
                 ShowGrid()
             Catch ex As Exception
                 MsgBox(ex.ToString & vbCrLf & ex.Message)
+                ' The rows before the error stay saved; the workbook and Excel are let go.
+                If Not xlsbook Is Nothing Then xlsbook.Close()
+                If Not xls Is Nothing Then xls.Quit()
             End Try
         End If
     End Sub

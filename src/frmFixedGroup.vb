@@ -67,8 +67,8 @@ Public Class frmFixedGroup
         ' typed values.
         If Not cmdsave.Enabled Then
             pos = dggroup.CurrentRowIndex
-            ' An empty grid has no current row.
-            If pos < 0 Then Exit Sub
+            ' An empty grid has no current row, or only its new-row slot.
+            If pos < 0 OrElse pos >= CType(dggroup.DataSource, DataTable).Rows.Count Then Exit Sub
             ' Column indexes 0, 1 and 2 follow the select order set in the load handler.
             txtgroup.Text = dggroup.Item(pos, 0)
             txttimediff.Text = dggroup.Item(pos, 1)

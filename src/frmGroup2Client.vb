@@ -143,6 +143,7 @@ Public Class frmGroup2Client
                 ' this loop, only the clients inserted before it remain.
                 For i = 0 To n - 1
                     client = lstto.Items.Item(i).ToString
+                    mobile = ""
                     com1 = New OleDbCommand("select mobileno from clientmaster where clientname=? ", con)
                     com1.Parameters.AddWithValue("clientname", client)
                     dr1 = com1.ExecuteReader
@@ -152,8 +153,7 @@ Public Class frmGroup2Client
                     ' mobileno, groupname, startdate, enddate, then a boolean.
                     com = New OleDbCommand("insert into groupclient values(?,?,?,?,?,True) ", con)
                     com.Parameters.AddWithValue("clientname", client)
-                    ' Appending "" turns a mobile that was never assigned (Nothing) into an empty
-                    ' string.
+                    ' A client with no clientmaster row gets an empty mobile.
                     com.Parameters.AddWithValue("mobileno", mobile & "")
                     com.Parameters.AddWithValue("groupname", cmbgroup.Text)
                     com.Parameters.AddWithValue("startdate", txtstart.Text)
@@ -232,16 +232,17 @@ Public Class frmGroup2Client
         lblcnt.Text = lstto.Items.Count
     End Sub
     Private Sub dggroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dggroup.Click
-        If cmdsave.Enabled = False Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If cmdsave.Enabled = False AndAlso dggroup.CurrentRowIndex >= 0 AndAlso dggroup.CurrentRowIndex < CType(dggroup.DataSource, DataTable).Rows.Count Then
             pos = dggroup.CurrentRowIndex
-            ' Setting the group re-runs the filtered query and rebinds the grid, so the dates are
-            ' read at pos from the refreshed grid, and any read error is ignored. Columns 0, 3 and
-            ' 4 follow the select order GroupName, StartDate, EndDate. Setting txtend fires
-            ' txtend_TextChanged, which loads lstto.
+            ' Setting the group re-runs the filtered query and rebinds the grid, so the row's dates
+            ' are read before it. Columns 0, 3 and 4 follow the select order GroupName, StartDate,
+            ' EndDate. Setting txtend fires txtend_TextChanged, which loads lstto.
+            Dim startdate As String = dggroup.Item(pos, 3), enddate As String = dggroup.Item(pos, 4)
             cmbgroup.Text = dggroup.Item(pos, 0)
             Try
-                txtstart.Text = dggroup.Item(pos, 3)
-                txtend.Text = dggroup.Item(pos, 4)
+                txtstart.Text = startdate
+                txtend.Text = enddate
             Catch ex As Exception
             End Try
         End If
@@ -278,7 +279,7 @@ Public Class frmGroup2Client
         End If
     End Sub
     Private Sub cmdexport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdexport.Click
-        Dim ExcelApp As New Excel.Application
+        Dim ExcelApp As Excel.Application
         Dim ExcelWorkBook As Excel.Workbook
         Dim ExcelworkSheet As Excel.Worksheet
         Dim fullPathWithFilename As String
@@ -303,30 +304,36 @@ Public Class frmGroup2Client
             ' The template overwrites any existing file at the chosen path.
             m.CopyTo(Filename, True)
 
+            ' The hidden instance starts only once there is a file to fill.
+            ExcelApp = New Excel.Application
             ExcelWorkBook = ExcelApp.Workbooks.Open(Filename)
-            ExcelworkSheet = ExcelWorkBook.ActiveSheet
+            Try
+                ExcelworkSheet = ExcelWorkBook.ActiveSheet
 
-            com = New OleDbCommand(query, con)
-            dr = com.ExecuteReader
-            ' Data starts at row 2, leaving row 1 as it is in the template. Columns run from
-            ' Chr(65) "A" to "E", so the first record fills A2:E2.
-            l = 2
-            Do While dr.Read
-                j = 65
-                i = 0
-                For i = 0 To 4
-                    ExcelworkSheet.Range(Chr(j) & l).Value = dr(i).ToString
-                    j += 1
-                Next
-                l += 1
-            Loop
-            dr.Close()
+                com = New OleDbCommand(query, con)
+                dr = com.ExecuteReader
+                ' Data starts at row 2, leaving row 1 as it is in the template. Columns run from
+                ' Chr(65) "A" to "E", so the first record fills A2:E2.
+                l = 2
+                Do While dr.Read
+                    j = 65
+                    i = 0
+                    For i = 0 To 4
+                        ExcelworkSheet.Range(Chr(j) & l).Value = dr(i).ToString
+                        j += 1
+                    Next
+                    l += 1
+                Loop
+                dr.Close()
 
-            ' The hidden instance saves and quits, and a new visible instance then opens the file
-            ' for the user. The template must contain a sheet named "Sheet1".
-            ExcelWorkBook.Save()
-            ExcelWorkBook.Close()
-            ExcelApp.Quit()
+                ' The hidden instance saves and quits, also after an error, and a new visible
+                ' instance then opens the file for the user. The template must contain a sheet
+                ' named "Sheet1".
+                ExcelWorkBook.Save()
+            Finally
+                ExcelWorkBook.Close()
+                ExcelApp.Quit()
+            End Try
             ExcelworkSheet = Nothing
             ExcelWorkBook = Nothing
             ExcelApp = Nothing

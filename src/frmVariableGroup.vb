@@ -65,7 +65,8 @@ Public Class frmVariableGroup
     Private Sub dggroup_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dggroup.Click
         ' Save is enabled only during add or edit, so clicking a row then does not overwrite the
         ' typed values.
-        If Not cmdsave.Enabled Then
+        ' Only a saved row is read: an empty grid has no current row, or only its new-row slot.
+        If Not cmdsave.Enabled AndAlso dggroup.CurrentRowIndex >= 0 AndAlso dggroup.CurrentRowIndex < CType(dggroup.DataSource, DataTable).Rows.Count Then
             pos = dggroup.CurrentRowIndex
             ' Column indexes 0, 1 and 2 follow the select order set in the load handler.
             txtgroup.Text = dggroup.Item(pos, 0)

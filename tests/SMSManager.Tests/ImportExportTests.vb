@@ -60,14 +60,20 @@ Public Class ImportExportTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The client with the sheet's mobile is updated even when column A spells its name
+    ''' otherwise; the stored name stays.
+    ''' </summary>
     <Fact>
     Sub ClientImportAddsRowsUntilColumnAIsEmptyAndUpdatesTheClientWithThatMobile()
         Fresh()
         Exec("insert into clientmaster values ('b','old','Pune','9002','','Paid',?,?,0,'','','','',False)", Today(-9), Today(-1))
+        Exec("insert into clientmaster values ('Dev','old','Pune','9004','','Paid',?,?,0,'','','','',False)", Today(-9), Today(-1))
         Dim file As String = Book(
             {"Name", "Address", "City", "Mobile", "Others", "Mode", "Start", "End", "Credit", "Birth", "Anniversary", "Payment", "Remarks", "Active"},
             {"a", "1 Road", "Delhi", 9001.0, "", "Paid", Today(-1), Today(30), 5.0, "", "", "Paid", "new", True},
             {"b", "2 Road", "Mumbai", 9002.0, "", "Paid", Today(-1), Today(30), 7.0, "", "", "Paid", "renewed", True},
+            {"Dev Anand", "4 Road", "Kochi", 9004.0, "", "Paid", Today(-1), Today(30), 7.0, "", "", "Paid", "", True},
             {Nothing, "no name"},
             {"c", "3 Road", "Goa", 9003.0, "", "Paid", Today(-1), Today(30), 5.0, "", "", "Paid", "", True})
         Dim frm As New frmClient1
@@ -75,12 +81,13 @@ Public Class ImportExportTests
         Messages.Clear()
         ClickWithFile(frm, "cmdimport_Click", file)
         Assert.Empty(Messages)
-        Assert.Equal(2, Scalar("select count(*) from clientmaster"))
+        Assert.Equal(3, Scalar("select count(*) from clientmaster"))
+        Assert.Equal("Kochi", Scalar("select city from clientmaster where clientname='Dev' and mobileno='9004'"))
         Assert.Equal("Delhi", Scalar("select city from clientmaster where clientname='a' and mobileno='9001'"))
         Assert.Equal("Mumbai", Scalar("select city from clientmaster where mobileno='9002'"))
         Assert.Equal(7, Scalar("select misscallcredit from clientmaster where mobileno='9002'"))
         Assert.True(Scalar("select active from clientmaster where mobileno='9002'"))
-        Assert.Equal("2 Records", frm.lblcount.Text)
+        Assert.Equal("3 Records", frm.lblcount.Text)
         frm.Dispose()
     End Sub
 
@@ -106,10 +113,12 @@ Public Class ImportExportTests
     Sub AutoReplyImportAddsNewMobilesUpdatesKnownOnesAndStopsAtAnEmptyColumnA()
         Fresh()
         Exec("insert into clientmasterAutoReply values ('b','Pune','9002','According To Date',?,?,0,False,'')", Today(-9), Today(-1))
+        Exec("insert into clientmasterAutoReply values ('Dev','Pune','9004','According To Credit','','',0,False,'')")
         Dim file As String = Book(
             {"Name", "City", "Mobile", "Type", "Start", "End", "Credit", "Active", "Remarks"},
             {"a", "Delhi", 9001.0, "According To Credit", "", "", 20.0, True, "new"},
             {"b", "Mumbai", 9002.0, "According To Date", Today(-1), Today(30), 0.0, True, "renewed"},
+            {"Dev Anand", "Kochi", 9004.0, "According To Credit", "", "", 20.0, True, ""},
             {},
             {"c", "Goa", 9003.0, "According To Credit", "", "", 20.0, True, ""})
         Dim frm As New frmClientAutoReply
@@ -117,11 +126,12 @@ Public Class ImportExportTests
         Messages.Clear()
         ClickWithFile(frm, "cmdimport_Click", file)
         Assert.Empty(Messages)
-        Assert.Equal(2, Scalar("select count(*) from clientmasterAutoReply"))
+        Assert.Equal(3, Scalar("select count(*) from clientmasterAutoReply"))
+        Assert.Equal("Kochi", Scalar("select city from clientmasterAutoReply where clientname='Dev' and mobileno='9004'"))
         Assert.Equal(20, Scalar("select smscredit from clientmasterAutoReply where clientname='a' and mobileno='9001'"))
         Assert.Equal(Today(30), Scalar("select enddate from clientmasterAutoReply where mobileno='9002'"))
         Assert.True(Scalar("select active from clientmasterAutoReply where mobileno='9002'"))
-        Assert.Equal("2 Records", frm.lblcount.Text)
+        Assert.Equal("3 Records", frm.lblcount.Text)
         frm.Dispose()
     End Sub
 

@@ -97,6 +97,7 @@ Public Class MenuFormTests
     Sub VariableTimeAddsEditsAndDeletesGroupsAndRefusesADuplicate()
         Fresh()
         Dim f = Open(Of frmVariableGroup)()
+        Click(f, "dggroup_Click")
         For Each n In {1, 2}
             Click(f, "cmdadd_Click")
             f.txtgroup.Text = "Close"
@@ -153,6 +154,9 @@ Public Class MenuFormTests
         Assert.Equal("1 Records", f.lblcount.Text)
         Box(f, "txtcliname").Text = "xyz"
         Assert.Equal("0 Records", f.lblcount.Text)
+        Box(f, "txtcliname").Text = ""
+        Box(f, "txtmobileno").Text = "9002"
+        Assert.Equal("1 Records", f.lblcount.Text)
         Click(f, "cmdcancel_Click")
         Box(f, "txtcliname").Text = "Ravi Kumar"
         Box(f, "txtmobileno").Text = "9002"
@@ -240,6 +244,50 @@ Public Class MenuFormTests
         Assert.Equal("9002", Scalar("select group_concat(mobileno) from groupclient where groupname='V'"))
         Assert.Equal("9001", Scalar("select group_concat(mobileno) from groupclient where groupname='F'"))
         Assert.Equal({"Record Saved", "Record Saved"}, Messages)
+    End Sub
+
+    ''' <summary>
+    ''' Picking a row loads its dates and the set saved with them, though the pick narrows the
+    ''' grid; saving the edited set replaces it, and a client with no client row gets no number.
+    ''' A pick on an empty grid does nothing.
+    ''' </summary>
+    <Fact>
+    Sub ClientGroupsAndGroupClientsLoadThePickedRowsSetAndSaveItEdited()
+        Fresh()
+        Client("a", "9001", "")
+        Client("b", "9002", "")
+        Exec("insert into fixedgroup values ('Gold',10,True)")
+        Exec("insert into fixedgroup values ('Silver',10,True)")
+        Dim a = Open(Of frmClient2Group)()
+        Dim b = Open(Of frmGroup2Client)()
+        Click(a, "dggroup_Click")
+        Click(b, "dggroup_Click")
+        Exec("insert into groupclient values ('a','9001','Gold',?,?,True)", Today(-1), Today(1))
+        Exec("insert into groupclient values ('b','9002','Gold',?,?,True)", Today(-2), Today(2))
+        Exec("insert into groupclient values ('b','9002','Silver',?,?,True)", Today(-2), Today(2))
+        Click(a, "cmdall_Click")
+        a.dggroup.CurrentRowIndex = 2
+        Click(a, "dggroup_Click")
+        Assert.Equal(Today(2), a.txtend.Text)
+        Assert.Equal({"Gold", "Silver"}, a.lstto.Items.Cast(Of String))
+        Click(a, "cmdedit_Click")
+        a.lstto.SetSelected(1, True)
+        Click(a, "cmdremove_Click")
+        Click(a, "cmdsave_Click")
+        Assert.Equal("Gold", Scalar("select group_concat(groupname) from groupclient where clientname='b'"))
+        Exec("insert into groupclient values ('b','9002','Silver',?,?,True)", Today(-2), Today(2))
+        Exec("insert into groupclient values ('z','9009','Silver',?,?,True)", Today(-2), Today(2))
+        Click(b, "cmdall_Click")
+        b.dggroup.CurrentRowIndex = 3
+        Click(b, "dggroup_Click")
+        Assert.Equal(Today(2), b.txtend.Text)
+        Assert.Equal({"b", "z"}, b.lstto.Items.Cast(Of String))
+        Click(b, "cmdedit_Click")
+        Click(b, "cmdsave_Click")
+        Assert.Equal("9002,", Scalar("select group_concat(mobileno) from (select mobileno from groupclient where groupname='Silver' order by clientname)"))
+        Assert.Equal({"Record Saved", "Record Saved"}, Messages)
+        a.Dispose()
+        b.Dispose()
     End Sub
 
     ''' <summary>
