@@ -52,9 +52,9 @@ Public Class ScriptUpdate
                         SubArr = LineArr(i).Split(vbTab)
                         If SubArr(1) <> "" Then
                             If SubArr(1).Length > 2 Then
-                                ' Field 1 needs at least five characters here; e.g. "XY1234"
-                                ' appends "123".
-                                SubArr(0) = SubArr(0) & SubArr(1).Substring(2, 3)
+                                ' Up to three characters from the third of field 1; e.g. "XY1234"
+                                ' appends "123" and "BEQ" appends "Q".
+                                SubArr(0) = SubArr(0) & Mid(SubArr(1), 3, 3)
                             End If
                         End If
                         scriptname = SubArr(0)
@@ -113,6 +113,7 @@ Public Class ScriptUpdate
 
             Catch ex As Exception
                 OdinGlobal = OdinGlobal & ex.ToString & vbCrLf
+                If Not mdr Is Nothing Then mdr.Close()
                 Thread.Sleep(gDelay)
                 If gFlag1 Then
                     Exit While
@@ -120,6 +121,7 @@ Public Class ScriptUpdate
             End Try
 
         End While
+        mcon.Close()
     End Sub
 
 

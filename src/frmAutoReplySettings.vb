@@ -64,6 +64,7 @@ Public Class frmAutoReplySettings
             com = New OleDbCommand("SELECT * FROM AutoReplySettings", con)
             dr = com.ExecuteReader
             If (dr.Read) Then
+                dr.Close()
                 ' Val turns the text into a number: "" gives 0 and "12abc" gives 12.
                 If rdbValidDays.Checked = True Then
                     ' This UPDATE has no WHERE, so it rewrites every row. Only WelcomeMsgDate gets
@@ -81,6 +82,7 @@ Public Class frmAutoReplySettings
                 MsgBox("Auto Reply Settings Saved Successfully...", MsgBoxStyle.Information, "Record Saved")
 
             Else
+                dr.Close()
                 ' If neither option is checked, nothing is written but the success message still
                 ' shows.
                 If rdbValidDays.Checked = True Then
@@ -163,11 +165,11 @@ Public Class frmAutoReplySettings
                     txtValidDays.Enabled = False
                     txtSMSCredit.Enabled = True
                 End If
-                dr2.Close()
             End If
+            dr2.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message + ex.StackTrace)
         End Try
         ' These fields are cleared rather than reloaded, and they are cleared even if the read
         ' failed.

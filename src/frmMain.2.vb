@@ -173,8 +173,9 @@ Partial Public Class frmMain
 
             CheckActiveClients()
 
-            ' The date literal is built from today's date in the current culture's format.
-            com = New OleDbCommand("select * from smscount where entrydate Like #" & Now.Date & "# ", con)
+            ' Today's date goes in as a Date parameter, so no culture's date order is involved.
+            com = New OleDbCommand("select * from smscount where entrydate=? ", con)
+            com.Parameters.AddWithValue("@entrydate", Now.Date)
             dr = com.ExecuteReader
             If dr.Read Then
                 sCounter = dr("Counter")
@@ -238,6 +239,7 @@ Partial Public Class frmMain
             ' Any failure skips all remaining load steps and shows the message together with the
             ' stack trace.
             MsgBox(ex.Message & ex.StackTrace, , "Error")
+            If Not dr1 Is Nothing Then dr1.Close()
         End Try
     End Sub
 

@@ -17,7 +17,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Writes one value per line: eight general settings, then five lines for each of groups 1 to
     ''' 12, which makes 68 lines in all. RestoreFromFile reads by position, so any line added,
-    ''' removed or reordered here must be mirrored there. Write errors are swallowed and can leave a
+    ''' removed or reordered here must be mirrored there. A write error is shown, and can leave a
     ''' partly written file.
     ''' </summary>
     Sub SaveToFile()
@@ -98,7 +98,7 @@ Partial Public Class frmMain
             sw.WriteLine(txtstoptime12.Text)
             sw.Close()
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Save Settings")
         End Try
     End Sub
 
@@ -109,10 +109,10 @@ Partial Public Class frmMain
     ''' failure keep their new values.
     ''' </summary>
     Sub RestoreFromFile()
+        Dim sr As StreamReader
         Try
 
             Dim filecheck As FileInfo
-            Dim sr As StreamReader
             filecheck = New System.IO.FileInfo(AppPath & "\Settings.txt")
             If filecheck.Exists Then
                 sr = New StreamReader(AppPath & "\Settings.txt")
@@ -287,7 +287,8 @@ Partial Public Class frmMain
                 NextLineChar = vbLf
             End If
         Catch ex As Exception
-
+            ' Closed so that SaveToFile can write the file again.
+            If Not sr Is Nothing Then sr.Close()
         End Try
 
     End Sub
@@ -298,11 +299,11 @@ Partial Public Class frmMain
         ' listed.
         OpenFileDialog1.InitialDirectory = "C:\"
         OpenFileDialog1.Filter = "*.xls|*.*"
-        ' Because FileName is cleared first, a cancelled dialog writes an empty path into
-        ' txtexcelpath.
+        ' A cancelled dialog leaves the path as it was.
         OpenFileDialog1.FileName = ""
-        OpenFileDialog1.ShowDialog()
-        txtexcelpath.Text = OpenFileDialog1.FileName
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            txtexcelpath.Text = OpenFileDialog1.FileName
+        End If
 
     End Sub
     ''' <summary>
@@ -345,8 +346,10 @@ Partial Public Class frmMain
             End If
 
             ' Range.Value returns a 1-based two-dimensional array when the range spans more than
-            ' one cell, which is why both loops start at 1.
-            arrvalue = wsheet.Range(startcell, stopcell).Value
+            ' one cell, which is why both loops start at 1. One cell gives its value alone, which
+            ' goes into (1, 1).
+            Dim cells As Object = wsheet.Range(startcell, stopcell).Value
+            If IsArray(cells) Then arrvalue = cells Else arrvalue(1, 1) = cells
             For nr As Integer = 1 To rcnt
                 For nc As Integer = 1 To ccnt
                     Try
@@ -357,13 +360,13 @@ Partial Public Class frmMain
                             Case Is = Nothing
                             Case Else
 
-                                ' Replace acts on every occurrence, not only the matched end. For
-                                ' example, "2.00/4.00" ends with ".00" and becomes "2/4".
+                                ' Only the matched end is dropped. For example, "2.00/4.00" becomes
+                                ' "2.00/4" here and "2/4" below.
                                 If value.EndsWith(".00") Then
-                                    value = value.Replace(".00", "")
+                                    value = value.Remove(value.Length - 3)
                                 End If
                                 If value.EndsWith(".0") Then
-                                    value = value.Replace(".0", "")
+                                    value = value.Remove(value.Length - 2)
                                 End If
                                 If value.Contains(".00/") Then
                                     value = value.Replace(".00/", "/")
@@ -385,35 +388,35 @@ Partial Public Class frmMain
                                 If value.Contains(".0-") Then
                                     value = value.Replace(".0-", "-")
                                 End If
-                                ' These drop a trailing zero after the first decimal digit
-                                ' wherever it appears in the text. For example, "12.50" becomes
-                                ' "12.5".
+                                ' These drop a zero that ends the decimals after the first decimal
+                                ' digit, wherever it appears in the text. For example, "12.50"
+                                ' becomes "12.5", and "0.105" stays as it is.
                                 If value.Contains(".10") Then
-                                    value = value.Replace(".10", ".1")
+                                    value = Regex.Replace(value, "\.10(?!\d)", ".1")
                                 End If
                                 If value.Contains(".20") Then
-                                    value = value.Replace(".20", ".2")
+                                    value = Regex.Replace(value, "\.20(?!\d)", ".2")
                                 End If
                                 If value.Contains(".30") Then
-                                    value = value.Replace(".30", ".3")
+                                    value = Regex.Replace(value, "\.30(?!\d)", ".3")
                                 End If
                                 If value.Contains(".40") Then
-                                    value = value.Replace(".40", ".4")
+                                    value = Regex.Replace(value, "\.40(?!\d)", ".4")
                                 End If
                                 If value.Contains(".50") Then
-                                    value = value.Replace(".50", ".5")
+                                    value = Regex.Replace(value, "\.50(?!\d)", ".5")
                                 End If
                                 If value.Contains(".60") Then
-                                    value = value.Replace(".60", ".6")
+                                    value = Regex.Replace(value, "\.60(?!\d)", ".6")
                                 End If
                                 If value.Contains(".70") Then
-                                    value = value.Replace(".70", ".7")
+                                    value = Regex.Replace(value, "\.70(?!\d)", ".7")
                                 End If
                                 If value.Contains(".80") Then
-                                    value = value.Replace(".80", ".8")
+                                    value = Regex.Replace(value, "\.80(?!\d)", ".8")
                                 End If
                                 If value.Contains(".90") Then
-                                    value = value.Replace(".90", ".9")
+                                    value = Regex.Replace(value, "\.90(?!\d)", ".9")
                                 End If
                                 ' Trim removes spaces only at the two ends of each cell before it
                                 ' is appended.

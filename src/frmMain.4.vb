@@ -737,7 +737,7 @@ Public Class MyHandler
 
         Dim arr() As String = temp.Split("=")
 
-        ' Any exception lands in the empty Catch and the function then returns False, as it also
+        ' Any exception is logged in the Catch and the function then returns False, as it also
         ' does when arr(0) is empty.
         Try
             If arr(0) <> "" Then
@@ -759,16 +759,16 @@ Public Class MyHandler
                         ' text.
                         If dr.GetValue(8) > 0 Then
                             ' When msg is not a key, newmsg is never assigned in this call and
-                            ' stays Nothing.
+                            ' stays Nothing, and no credit is taken for the empty reply.
                             If GroupMapData.ContainsKey(msg) Then
                                 newmsg = GroupMapData.Item(msg)
+                                ' The new credit is concatenated into the SQL as a number; only
+                                ' MobileNo is passed as a parameter.
+                                com1 = New OleDbCommand("UPDATE ClientMaster SET misscallcredit=" & Val(dr.GetValue(8) - 1) & " WHERE MobileNo=?", con)
+                                com1.Parameters.AddWithValue("@p1", If(recmob, ""))
+                                com1.ExecuteNonQuery()
                             End If
                             response.Content = newmsg
-                            ' The new credit is concatenated into the SQL as a number; only
-                            ' MobileNo is passed as a parameter.
-                            com1 = New OleDbCommand("UPDATE ClientMaster SET misscallcredit=" & Val(dr.GetValue(8) - 1) & " WHERE MobileNo=?", con)
-                            com1.Parameters.AddWithValue("@p1", If(recmob, ""))
-                            com1.ExecuteNonQuery()
                         ElseIf dr.GetValue(8) = 0 Then
                             com1 = New OleDbCommand("UPDATE ClientMaster SET misscallcredit=" & Val(dr.GetValue(8) - 1) & " WHERE MobileNo=?", con)
                             com1.Parameters.AddWithValue("@p1", If(recmob, ""))
@@ -790,8 +790,8 @@ Public Class MyHandler
                                     End If
                                 End If
                                 response.Content = misscallrply
-                                drr.Close()
                             End If
+                            drr.Close()
                         Else
                             response.Content = "Your Validity is Expired, To CONTINUE THIS SERVICE PLZ DEPOSIT RS.500 FOR 2000 SMS FOR 1 YEAR, FOR MORE INFO PLZ CALL 5550100199 THANKS."
                         End If
@@ -835,6 +835,9 @@ Public Class MyHandler
                 Return True
             End If
         Catch ex As Exception
+            globaltext = globaltext & "Error in Auto Reply to " & recmob & " at " & Now & " " & ex.Message & vbCrLf
+            If Not dr Is Nothing Then dr.Close()
+            If Not drr Is Nothing Then drr.Close()
         End Try
     End Function
 End Class

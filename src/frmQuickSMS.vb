@@ -111,6 +111,7 @@ Public Class frmQuickSMS
         Dim values As New List(Of Object)
         str = ""
         scripts = ""
+        message = ""
         ' The footer is saved to the registry before anything is sent, so it is kept even if
         ' sending stops partway.
         Application.CommonAppDataRegistry.SetValue("Footer", txtfooter.Text)
@@ -146,6 +147,11 @@ Public Class frmQuickSMS
                     values.Add(chkcontact.Items(o))
                 Next
             End If
+        End If
+        ' An empty choice of groups or contacts would give an empty IN list.
+        If sendto <> "Mobile" And str = "" Then
+            MsgBox("Please Select " & sendto & ".", , sendto)
+            Exit Sub
         End If
 
         If rdosimple.Checked = True Then

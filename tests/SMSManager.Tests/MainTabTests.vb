@@ -38,8 +38,9 @@ Public Class MainTabTests
 
     ''' <summary>
     ''' A sheet "Rates" whose rows 1-2 hold two groups' rates (numbers and texts such as 12.50 and
-    ''' 3.00) and whose row 3 holds texts the decimal tidying works on; row 4 is empty. Written
-    ''' again with another gold rate, it stands for the rates' program updating the file.
+    ''' 3.00) and whose row 3 holds texts the decimal tidying works on; row 4 is empty and row 5
+    ''' holds a rate with three decimals. Written again with another gold rate, it stands for the
+    ''' rates' program updating the file.
     ''' </summary>
     Private Function Workbook(Optional ByVal gold As Double = 12.5) As String
         Dim file As String = Path.Combine(Path.GetTempPath, "MainTabTests.xls")
@@ -47,7 +48,9 @@ Public Class MainTabTests
         Dim sheet = book.CreateSheet("Rates")
         Dim rows = {New Object() {"GOLD ", gold, "/", "3.00"},
                     New Object() {"SILVER", "12.50", "/", 3.0},
-                    New Object() {"A", "2.00/4.00", Nothing, "1.10+0.50"}}
+                    New Object() {"A", "2.00/4.00", Nothing, "1.10+0.50"},
+                    New Object() {Nothing, Nothing, Nothing, Nothing},
+                    New Object() {"0.105", Nothing, Nothing, Nothing}}
         For r As Integer = 0 To rows.Length - 1
             Dim row = sheet.CreateRow(r)
             For c As Integer = 0 To 3
@@ -199,6 +202,8 @@ Public Class MainTabTests
         StartExtract(f)
         Assert.Equal("A2/41.1+0.5" & vbCrLf & vbCrLf & "Demo Traders" & vbCrLf, f.retrivedata("A3", "D4"))
         Assert.Equal("12.5" & vbCrLf & "12.5" & vbCrLf & "Demo Traders" & vbCrLf, f.retrivedata("B1", "B2"))
+        Assert.Equal("0.105" & vbCrLf & "Demo Traders" & vbCrLf, f.retrivedata("A5", "B5"))
+        Assert.Equal("12.5" & vbCrLf & "Demo Traders" & vbCrLf, f.retrivedata("B2", "B2"))
         f.txtfirm.Text = ""
         Assert.Equal("/3" & vbCrLf, f.retrivedata("C1", "D1"))
         Click(f, "cmdstopextract_Click")

@@ -386,6 +386,35 @@ Public Class MenuFormTests
     End Sub
 
     ''' <summary>
+    ''' With Groups or Contacts chosen and none ticked, Send asks for one; a group text with no
+    ''' group message chosen does not send the last message again.
+    ''' </summary>
+    <Fact>
+    Sub QuickSMSAsksForAGroupOrContactAndNeverResendsTheLastMessage()
+        Fresh()
+        Route()
+        Exec("insert into fixedgroup values ('F',10,True)")
+        Dim f = Open(Of frmQuickSMS)()
+        f.rdogroups.Checked = True
+        Click(f, "cmdsend_Click")
+        f.rdocontacts.Checked = True
+        Click(f, "cmdsend_Click")
+        Assert.Equal({"Please Select Groups.", "Please Select Contacts."}, Messages)
+        f.rdomobile.Checked = True
+        Box(f, "txtmobile").Text = "9100"
+        f.txtme.Text = "Hi"
+        f.chkfooter.Checked = True
+        f.txtfooter.Text = "ACME"
+        Click(f, "cmdsend_Click")
+        Box(f, "txtmobile").Text = "9101"
+        f.rdogrptext.Checked = True
+        Click(f, "cmdsend_Click")
+        Assert.Equal({"9100.txt", "9101.txt"}, Queued().Keys.ToArray)
+        Assert.Equal(NextLineChar & "ACME Powered by www.brasatix.net", Queued()("9101.txt"))
+        f.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Through the internet route, group numbers go MobileRequest to a request, with the 91
     ''' prefix in the International format, the last batch holding the rest. The gateway here is
     ''' unreachable, so each request is logged with its URL.

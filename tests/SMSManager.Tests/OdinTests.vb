@@ -82,14 +82,16 @@ Public Class OdinTests
         OdinGlobal = ""
         StrData = WatchList(
             Row("NIFTY", "XY1234", "22000", "--1.5", "21900", "22100", "21850", "21950", "300", "10:15:00"),
+            Row("ITC", "BEQ", "450", "1", "449", "452", "447", "449", "700", "10:15:01"),
             Row("SBIN", "EQ", "800", "4", "790", "805", "788", "796", "5000", "10:15:01"))
         gDelay = 100
         gFlag1 = False
         Dim t As New System.Threading.Thread(AddressOf New ScriptUpdate().extract_rate) With {.IsBackground = True}
         t.Start()
         Try
-            Assert.True(WaitFor(Function() Scalar("select count(*) from scriptinfo") = 2))
+            Assert.True(WaitFor(Function() Scalar("select count(*) from scriptinfo") = 3))
             Assert.Equal(-1.5, Scalar("select change from scriptinfo where scriptname='NIFTY123'"))
+            Assert.Equal(450.0, Scalar("select lasttrade from scriptinfo where scriptname='ITCQ'"))
             Assert.Equal(800.0, Scalar("select lasttrade from scriptinfo where scriptname='SBIN'"))
 
             StrData = WatchList(
@@ -97,7 +99,7 @@ Public Class OdinTests
                 "SHORT" & vbTab & "EQ")
             Assert.True(WaitFor(Function() OdinGlobal.Contains("IndexOutOfRange")))
             StrData = WatchList(Row("TCS", "EQ", "3900", "10", "3890", "3910", "3880", "3890", "900", "10:21:00"))
-            Assert.True(WaitFor(Function() Scalar("select count(*) from scriptinfo") = 3))
+            Assert.True(WaitFor(Function() Scalar("select count(*) from scriptinfo") = 4))
             Assert.True(t.IsAlive)
             Assert.Equal(812.0, Scalar("select lasttrade from scriptinfo where scriptname='SBIN'"))
             Assert.Equal("10:20:00", Scalar("select lasttradetime from scriptinfo where scriptname='SBIN'"))
