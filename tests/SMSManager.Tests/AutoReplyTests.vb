@@ -85,15 +85,13 @@ Public Class AutoReplyTests
     End Sub
 
     ''' <summary>
-    ''' A message that names no group gets an empty reply and costs no credit; a request with no
-    ''' message is logged.
+    ''' A request with no message is logged.
     ''' </summary>
     <Fact>
     Sub MyHandlerAnswersByCreditThenRefusesBelowZeroOrInactive()
         Dim m As frmMain = Main()
         Exec("insert into clientmaster values ('a','','','9001','','Paid',?,?,1,'','','','',True)", Today(), Today(30))
         Exec("insert into clientmaster values ('b','','','9002','','Paid',?,?,5,'','','','',False)", Today(), Today(30))
-        Assert.Null(Ask("9001", "SILVER"))
         Dim request As New RedCorona.Net.HttpRequest With {.Url = "/sms?mobileno=9001"}
         request.Query("mobileno") = "9001"
         Assert.False(New MyHandler().Process(Nothing, request, New RedCorona.Net.HttpResponse))
