@@ -1,10 +1,5 @@
 Imports System.Data.OleDb
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
 
     Private Sub cmbgroup2_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbgroup2.GotFocus
         FillGroup()

@@ -3,13 +3,8 @@ Imports System.Data.OleDb
 Imports System.Web
 Imports excel = Microsoft.Office.Interop.Excel
 Imports System.Drawing.Text
-Imports KEIT.Http
 Imports Microsoft.Win32
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-
-#End Region
 
     Private Sub mnuclient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuclient.Click
         Client = New frmClient1()

@@ -12,7 +12,6 @@ Imports System.Linq
 Imports Microsoft.Office.Interop
 Imports System.Web
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Writes one value per line: eight general settings, then five lines for each of groups 1 to
