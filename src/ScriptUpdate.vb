@@ -18,7 +18,6 @@ Public Class ScriptUpdate
         Dim mdr As OleDbDataReader
         Dim tempstr As String
         Dim LineArr() As String
-        Dim line As String
         Dim SubArr() As String
         Dim scriptname As String
 

@@ -712,25 +712,15 @@ End Class
 Public Class MyHandler
     Inherits RedCorona.Net.SubstitutingFileReader
     Public Overrides Function Process(ByVal server As RedCorona.Net.HttpServer, ByVal request As RedCorona.Net.HttpRequest, ByVal response As RedCorona.Net.HttpResponse) As Boolean
-        ' Generic
-        Dim tmp, temp, tmpstr As String
-        Dim temp1 As String
-
         ' SMS Missed Call Variables
-        Dim mob, msg, misscallrply, recmob, newmsg, audiomsg1, audio1 As String
+        Dim msg, misscallrply, recmob, newmsg, audiomsg1, audio1 As String
         Dim dr, drr As OleDbDataReader
         Dim com, com1, com2 As OleDbCommand
 
-        '----
-        ' Retrieve the URL from the request
-        tmp = request.Url
         ' '?' and '&' become '=' so one Split separates the path from every key and value. For
         ' example, "/sms?mobileno=9&message=hi" splits into "/sms", "mobileno", "9", "message",
         ' "hi". Only arr(0) is tested; the values are read from request.Query.
-        tmpstr = tmp.Replace("?", "=")
-        temp = tmpstr.Replace("&", "=")
-
-        Dim arr() As String = temp.Split("=")
+        Dim arr() As String = request.Url.Replace("?", "=").Replace("&", "=").Split("=")
 
         ' Any exception is logged in the Catch and the function then returns False, as it also
         ' does when arr(0) is empty.
