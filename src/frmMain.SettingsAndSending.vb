@@ -495,45 +495,42 @@ Partial Public Class frmMain
     End Function
     ''' <summary>
     ''' Stores the prepared message for a group, with line breaks converted to the selected style.
-    ''' Any earlier entry under the same name is replaced. Returns no value.
+    ''' Any earlier entry under the same name is replaced.
     ''' </summary>
-    Public Function InsertGrMapData(ByVal GrName, ByVal msgUpdate)
-        Dim GrNm As String = GrName
-        Dim MsUp As String = msgUpdate
-        ' This local hides the form-level newlinestr within this method.
-        Dim newlinestr As String
+    Public Sub InsertGrMapData(ByVal GrName As String, ByVal msgUpdate As String)
+        Dim msg As String
         Try
 
             ' Removing the entry first lets Add take a group name that is already present.
-            If GroupMapData.ContainsKey(GrNm) = True Then
-                GroupMapData.Remove(GrNm)
-                newlinestr = MsUp
+            If GroupMapData.ContainsKey(GrName) = True Then
+                GroupMapData.Remove(GrName)
+                msg = msgUpdate
                 If rdcrlf.Checked = True Then
                     ' CRLF is folded to LF before LF is expanded to CRLF, so existing CRLF pairs
                     ' do not become CR CR LF. Example: "a" CRLF "b" LF "c" becomes "a" LF "b" LF
                     ' "c", then "a" CRLF "b" CRLF "c".
-                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
-                    newlinestr = newlinestr.Replace(vbLf, vbCrLf)
+                    msg = msg.Replace(vbCrLf, vbLf)
+                    msg = msg.Replace(vbLf, vbCrLf)
                 Else
                     ' LF mode only turns CRLF into LF. A lone CR stays as it is.
-                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                    msg = msg.Replace(vbCrLf, vbLf)
                 End If
-                GroupMapData.Add(GrNm, newlinestr)
+                GroupMapData.Add(GrName, msg)
             Else
-                newlinestr = MsUp
+                msg = msgUpdate
                 If rdcrlf.Checked = True Then
-                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
-                    newlinestr = newlinestr.Replace(vbLf, vbCrLf)
+                    msg = msg.Replace(vbCrLf, vbLf)
+                    msg = msg.Replace(vbLf, vbCrLf)
                 Else
-                    newlinestr = newlinestr.Replace(vbCrLf, vbLf)
+                    msg = msg.Replace(vbCrLf, vbLf)
                 End If
-                GroupMapData.Add(GrNm, newlinestr)
+                GroupMapData.Add(GrName, msg)
             End If
         Catch ex As Exception
             MsgBox(ex.Message & ex.StackTrace, MsgBoxStyle.OkOnly, "InsertGRoupMapData")
         End Try
 
-    End Function
+    End Sub
 
     ''' <summary>
     ''' The control of tab 1 to 12 whose name is the given prefix followed by the tab number.
