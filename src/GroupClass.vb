@@ -25,12 +25,12 @@ Public Class GroupClass
         cmd = New OleDbCommand("select * from fixedgroup where Groupname=? ", con)
         ' OLE DB binds "?" by position, not by this name.
         cmd.Parameters.AddWithValue("@Groupname", group)
-        Dim thread As OleDbDataReader = cmd.ExecuteReader
-        thread.Read()
+        Dim mdr As OleDbDataReader = cmd.ExecuteReader
+        mdr.Read()
         ' The second column of the first matching row is the time gap; with no matching row, Read
         ' returns False and this throws.
-        timediff = CInt(thread.Item(1))
-        thread.Close()
+        timediff = CInt(mdr.Item(1))
+        mdr.Close()
         con.Close()
     End Sub
 
