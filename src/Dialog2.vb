@@ -1,7 +1,7 @@
 Public Class Dialog2
 
     Private Sub cmdunregister_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdunregister.Click
-        Dim rs As String = MessageBox.Show("Are You Sure Want To Unregister SMS Manager ?", "Unregister", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        Dim rs As DialogResult = MessageBox.Show("Are You Sure Want To Unregister SMS Manager ?", "Unregister", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If rs = DialogResult.No Then Exit Sub
 
         AxActiveLock1.Unregister()

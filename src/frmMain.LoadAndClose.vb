@@ -22,7 +22,7 @@ Partial Public Class frmMain
             MsgBox("Please" & error_mes & "First and then Exit From Aplication", MsgBoxStyle.OkOnly, "Stop Error")
             Exit Sub
         Else
-            Dim rs As String = MessageBox.Show("Are You Sure Want To Quit From This Application ?", "LiveMarketRates Excel2SMS", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            Dim rs As DialogResult = MessageBox.Show("Are You Sure Want To Quit From This Application ?", "LiveMarketRates Excel2SMS", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
             If rs = DialogResult.No Then Exit Sub
             gReminder = True
@@ -35,10 +35,6 @@ Partial Public Class frmMain
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         SaveToFile()
-
-        If Not excelApp Is Nothing Then
-
-        End If
         ' Cancelling keeps the form open, so each close attempt only saves state through
         ' SaveToFile.
         e.Cancel = True

@@ -29,8 +29,8 @@ Public Class frmSMSCount
     End Sub
 
     Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
-        Dim abc As String = MessageBox.Show("Are You Sure Want To Delete All Records ?", "Delete All", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
-        If abc = vbNo Then
+        Dim rs As DialogResult = MessageBox.Show("Are You Sure Want To Delete All Records ?", "Delete All", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If rs = DialogResult.No Then
         Else
             ' There is no filter, so every row goes. Refreshing the grid afterward makes the label
             ' read "0 Records".
