@@ -192,7 +192,7 @@ Partial Public Class frmMain
         PaymentReminder.Show()
     End Sub
 
-    Private Sub mnusmscount_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusmscount.Click
+    Private Sub mnusmscount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnusmscount.Click
         SCount = New frmSMSCount
         SCount.Show()
     End Sub

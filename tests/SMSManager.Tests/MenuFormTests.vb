@@ -46,7 +46,7 @@ Public Class MenuFormTests
             ("mnuclient_Click", "frmClient1"), ("mnunotification_Click", "frmClientAlertSetting"),
             ("mnufixed_Click", "frmFixedGroup"), ("mnuvariable_Click", "frmVariableGroup"),
             ("mnuclisearch_Click", "frmClientSearch"), ("mnucligroups_Click", "frmClient2Group"),
-            ("mnugrpclients_Click", "frmGroup2Client"), ("mnusmscount_Click_1", "frmSMSCount"),
+            ("mnugrpclients_Click", "frmGroup2Client"), ("mnusmscount_Click", "frmSMSCount"),
             ("mnureminder_Click", "frmReminder"), ("mnusendtips_Click", "frmTips"),
             ("mnuquicksms_Click", "frmQuickSMS"), ("mnugateway_Click", "frmSettings"),
             ("AssignValidityToAllToolStripMenuItem_Click", "frmAssignCredit"),
