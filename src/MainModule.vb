@@ -333,7 +333,7 @@ Module MainModule
         dr1 = com1.ExecuteReader()
         If dr1.Read = True Then
             Dim clientname As String = dr1("clientname")
-            Dim suffixphoneno As String
+            Dim phoneno As String
             Dim rdiff As Integer = DateDiff(DateInterval.Day, Now.Date, dr1("enddate")) + 1
             If rdiff <= Remain1 Then
                 Dim c As Integer = Remain1 / Notime1
@@ -349,11 +349,11 @@ Module MainModule
                             ' The "International" format puts a fixed prefix before the stored
                             ' number. Any other value sends the number unchanged.
                             If MobileFormat = "International" Then
-                                suffixphoneno = "91" & filename
+                                phoneno = "91" & filename
                             Else
-                                suffixphoneno = filename
+                                phoneno = filename
                             End If
-                            MakeWebRequest(suffixphoneno, newex)
+                            MakeWebRequest(phoneno, newex)
                         ElseIf SendTP = "Audio" Then
                             If Expirea1 <> "" Then
                                 CheckTextFileExist(AudioFilePath, filename, Expirea1)
@@ -362,11 +362,11 @@ Module MainModule
                             End If
                         Else
                             If MobileFormat = "International" Then
-                                suffixphoneno = "91" & filename
+                                phoneno = "91" & filename
                             Else
-                                suffixphoneno = filename
+                                phoneno = filename
                             End If
-                            MakeWebRequest(suffixphoneno, newex)
+                            MakeWebRequest(phoneno, newex)
                             If Expirea1 <> "" Then
                                 CheckTextFileExist(AudioFilePath, filename, Expirea1)
                             Else
@@ -375,11 +375,11 @@ Module MainModule
                         End If
 
                         If MobileFormat = "International" Then
-                            suffixphoneno = "91" & adminmobileno
+                            phoneno = "91" & adminmobileno
                         Else
-                            suffixphoneno = adminmobileno
+                            phoneno = adminmobileno
                         End If
-                        MakeWebRequest(suffixphoneno, "Account Expire Message Sent To " & clientname)
+                        MakeWebRequest(phoneno, "Account Expire Message Sent To " & clientname)
                         com2 = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Reminder') ", con)
                         com2.Parameters.AddWithValue("@clientphone", filename)
                         com2.ExecuteNonQuery()
@@ -405,23 +405,23 @@ Module MainModule
             If isRegisteredUser = False Then
                 message = message & " Powered by www.brasatix.net"
             End If
-            Dim aa As String = URL
-            aa = aa.Replace("<mobileno>", mobstr)
-            aa = aa.Replace("<message>", HttpUtility.UrlEncode(message))
-            Dim a As String
+            Dim URLString As String = URL
+            URLString = URLString.Replace("<mobileno>", mobstr)
+            URLString = URLString.Replace("<message>", HttpUtility.UrlEncode(message))
+            Dim responseData As String
             Try
-                WebReq = WebRequest.Create(aa)
+                WebReq = WebRequest.Create(URLString)
                 Response = CType(WebReq.GetResponse, Net.HttpWebResponse)
                 st = Response.GetResponseStream
                 sr = New StreamReader(st)
-                a = sr.ReadToEnd
+                responseData = sr.ReadToEnd
                 sr.Close()
-                a = Trim(a)
-                If a.Contains(ResponseAnswer) = False Then
-                    globaltext = globaltext & "Error while Sending Request on URL : " & aa & " Reply : " & a & vbCrLf
+                responseData = Trim(responseData)
+                If responseData.Contains(ResponseAnswer) = False Then
+                    globaltext = globaltext & "Error while Sending Request on URL : " & URLString & " Reply : " & responseData & vbCrLf
                 End If
             Catch ex As Exception
-                globaltext = globaltext & "Error while Sending Request on URL : " & aa & " Reply : " & a & vbCrLf
+                globaltext = globaltext & "Error while Sending Request on URL : " & URLString & " Reply : " & responseData & vbCrLf
 
             End Try
 
@@ -463,8 +463,8 @@ Module MainModule
     ''' text skips the client.
     ''' </summary>
     Sub SendActiveSMS()
-        Dim adm As String
-        Dim username As String
+        Dim mobileno As String
+        Dim phoneno As String
         com4 = New OleDb.OleDbCommand("select * from clientmaster where startdate=cdate('" & Now.Date & "') ", con)
         dr4 = com4.ExecuteReader()
         While dr4.Read
@@ -488,31 +488,31 @@ Module MainModule
                 End If
                 voicemessage = voicemessage.Replace("<startdate>", dr4("startdate"))
                 voicemessage = voicemessage.Replace("<enddate>", dr4("enddate"))
-                adm = dr4("mobileno")
+                mobileno = dr4("mobileno")
                 ' Only "Voice" or "Both" write the welcome audio file.
                 If SendTP = "Voice" Or SendTP = "Both" Then
                     If voiceaudio <> "" Then
-                        CheckTextFileExist(AudioFilePath, adm, voiceaudio)
+                        CheckTextFileExist(AudioFilePath, mobileno, voiceaudio)
                     Else
-                        CheckTextFileExist(AudioFilePath, adm, voicemessage)
+                        CheckTextFileExist(AudioFilePath, mobileno, voicemessage)
                     End If
                 End If
                 ' The HTTP path runs the expiry check itself and counts the send here. The file
                 ' path counts through Generate.
                 If ThruInternet Then
-                    CheckInternetExpire(adm)
+                    CheckInternetExpire(mobileno)
                     If MobileFormat = "International" Then
-                        username = "91" & adm
+                        phoneno = "91" & mobileno
                     Else
-                        username = adm
+                        phoneno = mobileno
                     End If
-                    MakeWebRequest(username, voicemessage)
+                    MakeWebRequest(phoneno, voicemessage)
                     sCounter = sCounter + 1
                 Else
-                    GenerateSMS(adm, voicemessage)
+                    GenerateSMS(mobileno, voicemessage)
                 End If
                 com = New OleDb.OleDbCommand("insert into ReminderEntry values (?,'" & Now.Date & "','Yes','Activation') ", con)
-                com.Parameters.AddWithValue("@clientphone", adm)
+                com.Parameters.AddWithValue("@clientphone", mobileno)
                 com.ExecuteNonQuery()
             End If
             dr2.Close()

@@ -249,7 +249,7 @@ Public Class VarSameScriptThread
     ''' Failures are logged and never thrown, so one bad send doesn't stop the recipient loop.
     ''' </summary>
     Private Sub MakeWebRequest1(ByVal mobstr As String, ByVal message As String)
-        Dim str As String
+        Dim responseData As String
         If mobstr <> "" Then
 
             If isRegisteredUser = False Then
@@ -257,24 +257,24 @@ Public Class VarSameScriptThread
                 message = message & " Powered by www.smsgateway.example"
             End If
 
-            Dim s As String = URL
-            s = s.Replace("<mobileno>", mobstr)
-            s = s.Replace("<message>", HttpUtility.UrlEncode(message))
+            Dim URLString As String = URL
+            URLString = URLString.Replace("<mobileno>", mobstr)
+            URLString = URLString.Replace("<message>", HttpUtility.UrlEncode(message))
             Try
 
-                WebReq = WebRequest.Create(s)
+                WebReq = WebRequest.Create(URLString)
                 Response = WebReq.GetResponse
                 st = Response.GetResponseStream
                 sr = New StreamReader(st)
-                str = sr.ReadToEnd
+                responseData = sr.ReadToEnd
                 sr.Close()
-                str = Trim(str)
+                responseData = Trim(responseData)
                 ' Success means the trimmed reply contains ResponseAnswer anywhere.
-                If str.Contains(ResponseAnswer) = False Then
-                    globaltext = globaltext & "Error while Sending Request on URL : " & s & " Reply : " & str & vbCrLf
+                If responseData.Contains(ResponseAnswer) = False Then
+                    globaltext = globaltext & "Error while Sending Request on URL : " & URLString & " Reply : " & responseData & vbCrLf
                 End If
             Catch ex As Exception
-                globaltext = globaltext & "Error while Sending Request on URL : " & s & " Reply : " & str & vbCrLf
+                globaltext = globaltext & "Error while Sending Request on URL : " & URLString & " Reply : " & responseData & vbCrLf
             End Try
         End If
     End Sub
