@@ -35,9 +35,8 @@ Public Class frmReminder
     End Sub
 
     Private Sub cmddelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmddelete.Click
-        Dim tq As String
-        tq = CType(MessageBox.Show("Are You Sure Want To Delete All Records ?", "Delete All", MessageBoxButtons.YesNo, MessageBoxIcon.Question), String)
-        If tq = vbNo Then Exit Sub
+        Dim rs As DialogResult = MessageBox.Show("Are You Sure Want To Delete All Records ?", "Delete All", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        If rs = DialogResult.No Then Exit Sub
 
         Dim str As String
 
