@@ -4,8 +4,8 @@ Public Class frmQuickSMS
     ''' <summary>
     ''' These are form fields, so their values remain from one send to the next.
     ''' </summary>
-    Dim scripttype, formattype, scripts, sendto, str, mobileno, message As String
-    Dim s, mobilestr As String
+    Dim sendto, str, mobileno, message As String
+    Dim mobilestr As String
     Dim o As Object
     Dim count, i As Integer
     Public Sub FillGroup()
@@ -110,7 +110,6 @@ Public Class frmQuickSMS
     Private Sub cmdsend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdsend.Click
         Dim values As New List(Of Object)
         str = ""
-        scripts = ""
         message = ""
         ' The footer is saved to the registry before anything is sent, so it is kept even if
         ' sending stops partway.
@@ -241,7 +240,6 @@ Public Class frmQuickSMS
                     mobilestr = ""
                 End If
             End If
-            dr.Close()
         End If
         dr.Close()
         MsgBox("Messages are Generated", , "Messages")
