@@ -4,8 +4,6 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Public Class GroupClass
     Dim group As String
     Dim timediff As Integer, mytab As Integer
-    Dim thcount As Integer
-    Dim grcount As Single
     Dim starttm As String
     Dim stoptm As String
 

@@ -16,7 +16,7 @@ Public Class ReminderClass
     Dim sr As IO.StreamReader
 
     Dim birthmes, annmes, birtha, anna, t As String, i As Integer
-    Dim mobile, msg, fpath, mobilestr As String
+    Dim mobile, mobilestr As String
 
     ''' <summary>
     ''' Only the first row of notificationsetting and voicesetting is read. If a table is empty, its

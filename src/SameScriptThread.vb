@@ -9,7 +9,7 @@ Public Class SameScriptThread
     Dim mcon1 As New OleDb.OleDbConnection(constr)
     Dim mcom1, mcom2 As OleDb.OleDbCommand
     Dim mdr1, mdr2 As OleDb.OleDbDataReader
-    Dim group, newurl, answer, s, mobilestr As String
+    Dim group, mobilestr As String
     Dim p, mytab As Integer
 
     Dim msg, mobileno, starttm, stoptm As String

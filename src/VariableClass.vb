@@ -5,9 +5,7 @@ Imports System.Windows.Forms
 
 Public Class VariableClass
     Dim group As String
-    Private thcount As Integer
     Dim mytab As Integer
-    Dim grcount As Single
     Dim t(40) As String
     Dim timediff As String
     Dim starttm, stoptm As String
