@@ -17,14 +17,13 @@ Public Class VarSameScriptThread
     Private mcon1 As OleDbConnection = New OleDbConnection(constr)
     Private mcom1, mcom2 As OleDbCommand
     Private mdr1, mdr2 As OleDbDataReader
-    Private group, s, mobilestr As String
-    Private p, mytab As Integer
+    Private group, mobilestr As String
+    Private mytab As Integer
     Private msg As String
     Private mobileno As String
     Private starttm, stoptm As String
     Private mytotthread, mynum As Integer
     Private count As Integer
-    Dim mydelay As String
     Dim t(40) As String
     Dim WebReq As WebRequest
     Dim Response As HttpWebResponse
@@ -40,8 +39,7 @@ Public Class VarSameScriptThread
         mcon1.Open()
         mytotthread = totthread
         mynum = num
-        mydelay = timediff
-        t = mydelay.Split(",")
+        t = timediff.Split(",")
         starttm = starttime
         stoptm = stoptime
         mytab = TabNo
@@ -60,7 +58,7 @@ Public Class VarSameScriptThread
         Dim mdr As OleDbDataReader
         Dim chk As Integer
         Dim resul, res1, res2 As Long
-        Dim st As String
+        Dim lasttm As String
         Dim j As Integer
         Dim cmd As OleDbCommand
 
@@ -80,11 +78,9 @@ Public Class VarSameScriptThread
                     mcom.Parameters.AddWithValue("@groupname", group)
                     mdr = mcom.ExecuteReader()
                     mdr.Read()
-                    Dim SmsDate As DateTime
-                    SmsDate = mdr.GetDateTime(0)
-                    st = SmsDate.ToString()
+                    lasttm = mdr.GetDateTime(0).ToString()
                     mdr.Close()
-                    resul = DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Convert.ToDateTime(st))
+                    resul = DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Convert.ToDateTime(lasttm))
                     If resul < 0 Then
                         res1 = DateDiff(DateInterval.Second, Convert.ToDateTime(t(j)), Now)
                         If res1 > 0 Then
@@ -202,7 +198,7 @@ Public Class VarSameScriptThread
     ''' </summary>
     Private Sub CheckInternetExpire1(ByVal filename As String)
         Dim mymessage, mstr As String
-        Dim check, nofofdays, remday As Integer
+        Dim nofofdays, remday As Integer
         mcom1 = New OleDbCommand("Select * from clientmaster where mobileno=? ", mcon1)
         mcom1.Parameters.AddWithValue("@mobileno", filename)
         mdr1 = mcom1.ExecuteReader()
@@ -213,8 +209,7 @@ Public Class VarSameScriptThread
                 ' Rounded to Integer; e.g. Remain1 10 and Notime1 2 give 5, so reminders fall at
                 ' remday 10, 5, 0, -5 and so on. It must come out at least 1, or Mod throws.
                 nofofdays = Remain1 / Notime1
-                check = remday Mod nofofdays
-                If check = 0 Then
+                If remday Mod nofofdays = 0 Then
                     mcom2 = New OleDbCommand("select * from ReminderEntry where clientphone=? and todaydate=cdate('" & Now.Date & "') and send='Yes' and messagetype='Reminder'", mcon1)
                     mcom2.Parameters.AddWithValue("@clientphone", filename)
                     mdr2 = mcom2.ExecuteReader
