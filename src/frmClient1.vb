@@ -1,9 +1,9 @@
 Public Class frmClient1
     Dim flag, oldstatus, sflag As Boolean
     Dim pos As Integer
-    Dim context, oldmobile, oldname, str, filename, group, mobileno As String
-    Dim mobilestr, answer, query As String
-    Dim i, j, k, n As Integer
+    Dim context, oldmobile, oldname, filename As String
+    Dim mobilestr, query As String
+    Dim i, j, k As Integer
     Dim queryvalues As New List(Of Object)
     ''' <summary>
     ''' OleDb matches "?" placeholders by position, not by name, so values must be passed in the
@@ -383,12 +383,11 @@ Public Class frmClient1
         OpenFileDialog1.Filter = "*.xls|*.*"
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
-        str = OpenFileDialog1.FileName
-        filename = str
+        filename = OpenFileDialog1.FileName
         Dim xlapp As Microsoft.Office.Interop.Excel.Application
         Dim xlwrk As Microsoft.Office.Interop.Excel.Workbook
         Dim xlsht As Microsoft.Office.Interop.Excel.Worksheet
-        If str <> "" Then
+        If filename <> "" Then
             Try
                 xlapp = New Microsoft.Office.Interop.Excel.Application
                 xlwrk = xlapp.Workbooks.Open(filename)
@@ -398,17 +397,18 @@ Public Class frmClient1
                 ' empty.
                 Do While (xlsht.Range("A" & k).Value <> Nothing)
                     j = 65
-                    ' Columns A to N (Chr 65 to 78) go into pos(1) to pos(14); pos(0) is not used.
-                    Dim pos(14) As String
+                    ' Columns A to N (Chr 65 to 78) go into exceldata(1) to exceldata(14);
+                    ' exceldata(0) is not used.
+                    Dim exceldata(14) As String
                     '============get cell values========
                     For i = 1 To 14
-                        pos(i) = xlsht.Range(Chr(j) & k).Value
+                        exceldata(i) = xlsht.Range(Chr(j) & k).Value
                         j = j + 1
                     Next i
                     '=======update the already existing client==============
                     com = New OleDb.OleDbCommand("select * from clientmaster where mobileno=? ", con)
                     ' An existing client is found by the sheet's mobile number alone.
-                    AddParams(com, pos(4))
+                    AddParams(com, exceldata(4))
                     dr = com.ExecuteReader
                     Dim found As Boolean = dr.Read
                     ' The row found keeps its stored name, which may differ from column A.
@@ -421,20 +421,20 @@ Public Class frmClient1
                         ' The values follow this SET list, which puts active before remarks,
                         ' unlike the insert. Column N must hold something CBool accepts. Otherwise
                         ' the exception stops the import, and rows already processed stay written.
-                        AddParams(com1, pos(2), pos(3), pos(4), pos(5), pos(6), pos(7), pos(8), Val(pos(9)), pos(10), pos(11), pos(12), CBool(pos(14)), pos(13), storedname, pos(4))
+                        AddParams(com1, exceldata(2), exceldata(3), exceldata(4), exceldata(5), exceldata(6), exceldata(7), exceldata(8), Val(exceldata(9)), exceldata(10), exceldata(11), exceldata(12), CBool(exceldata(14)), exceldata(13), storedname, exceldata(4))
                         com1.ExecuteNonQuery()
                         ' As in manual edits, the welcome notice is sent only on an
                         ' inactive-to-active change.
-                        If wasactive = False And CBool(pos(14)) = True Then
-                            SendActivationSMS(pos(14), pos(4), pos(7), pos(8))
+                        If wasactive = False And CBool(exceldata(14)) = True Then
+                            SendActivationSMS(exceldata(14), exceldata(4), exceldata(7), exceldata(8))
                         End If
                     Else
                         com1 = New OleDb.OleDbCommand("insert into clientmaster values (?,?,?,?,?,?,?,?,?,?,?,?,?,? )", con)
-                        AddParams(com1, pos(1), pos(2), pos(3), pos(4), pos(5), pos(6), pos(7), pos(8), Val(pos(9)), pos(10), pos(11), pos(12), pos(13), CBool(pos(14)))
+                        AddParams(com1, exceldata(1), exceldata(2), exceldata(3), exceldata(4), exceldata(5), exceldata(6), exceldata(7), exceldata(8), Val(exceldata(9)), exceldata(10), exceldata(11), exceldata(12), exceldata(13), CBool(exceldata(14)))
                         com1.ExecuteNonQuery()
-                        SendCreateSMS(pos(14), pos(4), pos(7), pos(8))
-                        If pos(14) Then
-                            SendActivationSMS(pos(14), pos(4), pos(7), pos(8))
+                        SendCreateSMS(exceldata(14), exceldata(4), exceldata(7), exceldata(8))
+                        If exceldata(14) Then
+                            SendActivationSMS(exceldata(14), exceldata(4), exceldata(7), exceldata(8))
                         End If
                     End If
                     k = k + 1
