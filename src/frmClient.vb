@@ -3,8 +3,8 @@ Public Class frmClient
     Dim oldstatus As Boolean
     Dim context As String
     Dim oldmobile As String
-    Dim str, filename As String
-    Dim group, mobileno, mobilestr, answer, query As String
+    Dim filename As String
+    Dim group, mobilestr, query As String
     Dim i, j, k, n As Integer
     Dim sflag As Boolean
     Dim pos As Integer
@@ -511,9 +511,8 @@ Public Class frmClient
         OpenFileDialog1.Filter = "*.xls|*.*"
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
-        str = OpenFileDialog1.FileName
-        filename = str
-        If str <> "" Then
+        filename = OpenFileDialog1.FileName
+        If filename <> "" Then
             Dim app As Microsoft.Office.Interop.Excel.Application
             Dim book As Microsoft.Office.Interop.Excel.Workbook
             Try

@@ -1,6 +1,5 @@
 Imports System.Data.OleDb
 Public Class frmClient2Group
-    Dim flag As Boolean
      Dim pos, n, i As Integer
     Dim group, query As String
     Public Sub EnableText(ByVal enable As Boolean)

@@ -2,10 +2,9 @@ Imports Microsoft.Office.Interop
 
 Public Class frmClientAutoReply
 
-    Dim flag, oldstatus, sflag As Boolean
+    Dim flag, sflag As Boolean
     Dim pos As Integer
-    Dim context, oldmobile, str, filename, group, mobileno, mobilestr, answer, query As String
-    Dim i, j, k, n As Integer
+    Dim context, oldmobile, filename, mobilestr, query As String
     Dim queryParams As New List(Of Object)
 
     ''' <summary>
@@ -128,7 +127,6 @@ Public Class frmClientAutoReply
             EnableText(True)
             EnableButton(False)
             oldmobile = txtmobileno.Text
-            oldstatus = chkactive.Checked
             cmbcity.Focus()
         End If
     End Sub
@@ -456,9 +454,8 @@ Public Class frmClientAutoReply
         OpenFileDialog1.Filter = "*.xls|*.*"
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
-        str = OpenFileDialog1.FileName
-        filename = str
-        If str <> "" Then
+        filename = OpenFileDialog1.FileName
+        If filename <> "" Then
             Dim xls As Excel.Application
             Dim xlsbook As Excel.Workbook
             Try

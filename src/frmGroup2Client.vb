@@ -8,7 +8,6 @@ Imports System.IO
 ''' name plus start and end date text, and Save replaces the whole set.
 ''' </summary>
 Public Class frmGroup2Client
-    Dim flag As Boolean
     ''' <summary>
     ''' These counters are shared by every handler. Each handler resets the ones it uses before
     ''' looping.
@@ -317,7 +316,6 @@ Public Class frmGroup2Client
                 l = 2
                 Do While dr.Read
                     j = 65
-                    i = 0
                     For i = 0 To 4
                         ExcelworkSheet.Range(Chr(j) & l).Value = dr(i).ToString
                         j += 1
