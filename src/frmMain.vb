@@ -378,20 +378,16 @@ Partial Public Class frmMain
     ''' In VB.NET the As clause covers every name in the list, so all of these are String. They
     ''' start as Nothing, not as an empty string.
     ''' </summary>
-    Dim fullname, filename, filename1, mobile, req, newlinestr As String
-    ''' <summary>
-    ''' Long is 64-bit, so credit can hold values beyond the Integer limit of 2,147,483,647.
-    ''' </summary>
-    Dim credit As Long
+    Dim mobile, req, newlinestr As String
     ''' <summary>
     ''' All of these are String by the same As rule and start as Nothing.
     ''' </summary>
-    Dim r1, r2, r3, r4, excelf As String
+    Dim r1, r2, r3, r4 As String
     ''' <summary>
     ''' All of these are Integer and start at 0. Being form-level, each keeps whatever value a
     ''' method last wrote to it.
     ''' </summary>
-    Dim count, p, i, l, l1 As Integer
+    Dim count, i As Integer
     Dim error_mes As String
     ''' <summary>
     ''' IntPtr fields start as IntPtr.Zero until assigned.
@@ -409,14 +405,5 @@ Partial Public Class frmMain
     ''' Boolean fields start as False.
     ''' </summary>
     Dim first As Boolean
-    ''' <summary>
-    ''' The DdeClient must be connected before any request or advise loop, and it holds its
-    ''' conversation until it is disconnected or disposed.
-    ''' </summary>
-    Dim ddeClient_dgv As NDde.Client.DdeClient
-    ''' <summary>
-    ''' These are all Integer by the same As rule and start at 0.
-    ''' </summary>
-    Dim x, y, rows, cols As Integer
 
 End Class
