@@ -51,8 +51,6 @@ Module MainModule
     Public C_var_same_scr(30) As VarSameScriptThread
     Public thr_same_scr(30) As Thread
     Public C_same_scr(30) As SameScriptThread
-    Public c1 As Integer
-    Public c2 As Integer
     Public CliName As String
     Public MobNo As String
     Public isRegisteredUser As Boolean

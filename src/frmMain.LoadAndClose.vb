@@ -125,8 +125,6 @@ Partial Public Class frmMain
             d = New DirectoryInfo("C:\brasatix\Sms\Queue\receivedMessages")
             RestoreFromFile()
             FillGroup()
-            c1 = 0
-            c2 = 0
             com1 = New OleDbCommand("select * from settings", con)
 
 
