@@ -287,7 +287,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub cmdpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdpath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdpath.Click
 
         ' The filter shows "*.xls" as its label, but its pattern is "*.*", so every file is
         ' listed.

@@ -31,10 +31,10 @@ Public Class ImportExportTests
     End Function
 
     ''' <summary>
-    ''' Runs the handler while the file dialog it shows gets the path typed in and Open (or Save)
-    ''' pressed, as a user would.
+    ''' Runs the handler, or clicks the button, while the file dialog it shows gets the path typed
+    ''' in and Open (or Save) pressed, as a user would.
     ''' </summary>
-    Private Sub ClickWithFile(ByVal form As Object, ByVal handler As String, ByVal file As String)
+    Private Sub ClickWithFile(ByVal form As Object, ByVal handler As String, ByVal file As String, Optional ByVal button As Button = Nothing)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -54,7 +54,11 @@ Public Class ImportExportTests
         Next
         t.Start()
         Try
-            Click(form, handler)
+            If button Is Nothing Then
+                Click(form, handler)
+            Else
+                GetType(Button).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(button, {EventArgs.Empty})
+            End If
         Finally
             t.Dispose()
         End Try
@@ -202,5 +206,20 @@ Public Class ImportExportTests
         Assert.Empty(Queued())
         frm.Dispose()
         ObjMain.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' The main window's browse button puts the workbook picked in its dialog into the path box.
+    ''' </summary>
+    <Fact>
+    Sub MainWindowsBrowseButtonPicksTheWorkbook()
+        Fresh()
+        Dim f As New frmMain
+        f.Show()
+        Dim file As String = Book(New Object() {"GOLD"})
+        ClickWithFile(f, Nothing, file, f.cmdpath)
+        Assert.Equal(file, f.txtexcelpath.Text)
+        IO.File.Delete(file)
+        f.Dispose()
     End Sub
 End Class
